@@ -1,0 +1,38 @@
+Public Class FormTabs
+
+    Dim TabSpacingNumbers As String = "23456789" & vbBack
+
+    Private Sub FormTabs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Overwrites the designer placeholder text "Label3".
+        Label3.Text = "Tab spacing is the number of spaces to use when the" & vbCrLf & _
+                      "tab key is pressed."
+        If TabSpaceSelectNum.Value <> 4 Then
+            Exit Sub
+        Else
+            TabSpaceSelectNum.Value = 4
+            Me.TopMost = True
+        End If
+
+    End Sub
+
+    Private Sub SetValue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabSpaceSetValue.Click
+        ' Closing leaves the chosen value in TabSpaceSelectNum; this handler stores it nowhere
+        ' else.
+        Me.Close()
+    End Sub
+
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TabSpaceSelectNum.KeyPress
+        If e.KeyChar = TabSpacingNumbers Then
+            e.Handled = True
+        End If
+        e.Handled = False
+    End Sub
+
+    Private Sub DefaultTabSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultTabBtnConfig.Click
+        ' Resets to the designer default of 4 before closing, so the control holds the default
+        ' afterwards.
+        TabSpaceSelectNum.Value = 4
+        Me.Close()
+    End Sub
+
+End Class
