@@ -135,7 +135,6 @@ Partial Public Class Form1
         ' kept in step with it. A clean document exits at once without asking.
         If SaveToolStripMenuItem.Enabled = False Then
             Me.Text = Me.Text.Replace("*", "")
-            Application.Exit()
             Exit Sub
         ElseIf SaveToolStripMenuItem.Enabled = True Then
             If Not Me.Text.Contains("*") Then
