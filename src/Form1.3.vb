@@ -89,8 +89,9 @@ Partial Public Class Form1
                 PlaceHolder = RichTextBox1.TextLength
             End If
             a = RichTextBox1.Find(QuickSearchTextArea.Text, PlaceHolder, b) 'PlaceHolder is the location the RichTextbox starts the search from - in this case the cursor location
-            ' After a match, Find leaves the match selected, so the next search starts one
-            ' character past its start. Starting there instead would find the same match again.
+            If a >= 0 Then RichTextBox1.Select(a, QuickSearchTextArea.Text.Length)
+            ' After a match, the match is selected, so the next search starts one character
+            ' past its start. Starting there instead would find the same match again.
             PlaceHolder = RichTextBox1.SelectionStart + 1 'the second search iteration (which is second key press) starts from the cursor, which selects entire found string
             If (a < 0) Then
                 ' Each Yes resets the start to 0 and runs the search again through the button. If
@@ -109,6 +110,7 @@ Partial Public Class Form1
             ' that end bound is one past the match start, so the next press finds the occurrence
             ' before it.
             a = RichTextBox1.Find(QuickSearchTextArea.Text, 0, PlaceHolder, c)
+            If a >= 0 Then RichTextBox1.Select(a, QuickSearchTextArea.Text.Length)
             PlaceHolder = RichTextBox1.SelectionStart + 1
             If a < 0 Then
                 If MessageBox.Show("There are no more occurances of the text " & QuickSearchTextArea.Text & vbNewLine & "or the text does not exist in the document. Would you like to start from the beginning of the document?", "Not found", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then

@@ -76,6 +76,7 @@ Public Class FormFind
             If ckCaseSensitive.Checked Then SearchOption = SearchOption Or RichTextBoxFinds.MatchCase
             If ckWholeWord.Checked Then SearchOption = SearchOption Or RichTextBoxFinds.WholeWord
             index = Form1.RichTextBox1.Find(txtFind.Text, PlaceHolder, SearchOption)
+            If index >= 0 Then Form1.RichTextBox1.Select(index, txtFind.Text.Length)
 
             ' The next downward search starts one character past the start of the current
             ' selection, so the match just found is not found again. A match at 10 makes the next
@@ -103,6 +104,7 @@ Public Class FormFind
             ' With Reverse, this finds the last match lying between 0 and PlaceHolder, which moves
             ' the search upward.
             index = Form1.RichTextBox1.Find(txtFind.Text, 0, PlaceHolder, SearchOption)
+            If index >= 0 Then Form1.RichTextBox1.Select(index, txtFind.Text.Length)
             PlaceHolder = Form1.RichTextBox1.SelectionStart + 1
             If index < 0 Then
                 Dim answer = MessageBox.Show("There are no more occurances of the text " + txtFind.Text + vbCrLf + "or the text does not exist in the document. Would you like to start from the beginning of the document?", "Not found", MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
@@ -154,6 +156,7 @@ Public Class FormFind
             Do
                 index = Form1.RichTextBox1.Find(txtFind.Text, PlaceHolder, SearchOption)
                 If index < 0 Then Exit Do
+                Form1.RichTextBox1.Select(index, txtFind.Text.Length)
                 Form1.RichTextBox1.SelectedText = txtReplace.Text
                 ' The next Find starts from the selection the replacement leaves. The loop ends
                 ' only when Find returns -1.
