@@ -266,7 +266,7 @@ Public Class FormEncryption
             'Compares passwords
             MessageBox.Show("The passwords did not match. please make sure that you enter the password more carefully and try again.", "Warning", MessageBoxButtons.OK, _
           MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-        ElseIf MessageBox.Show("Would you like to export a textfile containing your password for backup?", "Information", MessageBoxButtons.OK, _
+        ElseIf MessageBox.Show("Would you like to export a textfile containing your password for backup?", "Information", MessageBoxButtons.YesNo, _
                      MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
             'Tells the program to dump your password 
             If Not System.IO.Directory.Exists("Key Backups") Then
@@ -284,6 +284,10 @@ Public Class FormEncryption
             'Write 
             text.Close()
             'Close
+            MessageBox.Show("Export has been successfully created in " & System.IO.Directory.GetCurrentDirectory(), "Information", MessageBoxButtons.OK, _
+                   MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Encrypt()
+            EncryptFile()
             Dim i2 As String = Form1.filepath.Text
 
             If RUnencrypted.Checked = True Then
@@ -292,11 +296,6 @@ Public Class FormEncryption
                 End If
 
             End If
-
-            MessageBox.Show("Export has been successfully created in " & System.IO.Directory.GetCurrentDirectory(), "Information", MessageBoxButtons.OK, _
-                   MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-            Encrypt()
-            EncryptFile()
         Else
             Encrypt()
             EncryptFile()
