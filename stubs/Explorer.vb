@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Stand-in for the Windows file manager (explorer.exe), which the editor starts with a folder to
-''' show. Under Mono, Process.Start("explorer.exe", folder) runs this program when stubs/bin is on
-''' PATH; it shows the folder by listing its entries, reading backslashes as slashes.
+''' show. Under Mono, Process.Start("explorer.exe", folder) runs the launcher stubs/bin/explorer.exe
+''' (or Explorer.exe) when stubs/bin is on PATH, and it starts this program, which shows the folder by
+''' listing its entries, reading backslashes as slashes.
 ''' </summary>
 Module Explorer
 
