@@ -55,21 +55,21 @@ Public Module ViewTests
                End Sub)
         Form1.FontToolStripMenuItem.PerformClick()
         Check(WaitFor(Function() Form1.RichTextBox1.Font.SizeInPoints = 20), "Font")
-        Answer(PickColor(200, 10, 20))
-        Form1.TextToolStripMenuItem.PerformClick()
-        Same(Color.FromArgb(200, 10, 20).ToArgb(), Form1.RichTextBox1.ForeColor.ToArgb(), "Text color")
-        Answer(PickColor(30, 40, 50))
-        Form1.BackgroundToolStripMenuItem.PerformClick()
-        Same(Color.FromArgb(30, 40, 50).ToArgb(), Form1.RichTextBox1.BackColor.ToArgb(), "Background color")
-        Answer(PickColor(60, 70, 80))
-        Form1.TopBarToolStripMenuItem.PerformClick()
-        Same(Color.FromArgb(60, 70, 80).ToArgb(), Form1.MenuStrip1.BackColor.ToArgb(), "Top Bar color")
-        Answer(PickColor(90, 100, 110))
-        Form1.BottomBarToolStripMenuItem.PerformClick()
-        Same(Color.FromArgb(90, 100, 110).ToArgb(), Form1.StatusStrip1.BackColor.ToArgb(), "Bottom Bar color")
+        Dim colored As New Dictionary(Of ToolStripMenuItem, Func(Of Color)) From {
+            {Form1.TextToolStripMenuItem, Function() Form1.RichTextBox1.ForeColor},
+            {Form1.BackgroundToolStripMenuItem, Function() Form1.RichTextBox1.BackColor},
+            {Form1.TopBarToolStripMenuItem, Function() Form1.MenuStrip1.BackColor},
+            {Form1.BottomBarToolStripMenuItem, Function() Form1.StatusStrip1.BackColor}}
+        Dim red As Integer = 0
+        For Each item In colored
+            red += 50
+            Answer(PickColor(red, 40, 50))
+            item.Key.PerformClick()
+            Same(Color.FromArgb(red, 40, 50).ToArgb(), item.Value.Invoke().ToArgb(), item.Key.Text & " color")
+        Next
         Answer("Cancel")
         Form1.BackgroundToolStripMenuItem.PerformClick()
-        Same(Color.FromArgb(30, 40, 50).ToArgb(), Form1.RichTextBox1.BackColor.ToArgb(), "Cancel keeps the color")
+        Same(Color.FromArgb(100, 40, 50).ToArgb(), Form1.RichTextBox1.BackColor.ToArgb(), "Cancel keeps the color")
         Functions.LoadDefaultConfig()
     End Sub
 
