@@ -389,7 +389,7 @@ Partial Public Class Form1
                     FileOpen(1, filepath.Text, OpenMode.Input)
                     Do While Not EOF(1)
                         s = LineInput(1)
-                        sb &= s & vbCrLf
+                        sb &= s & vbLf
                     Loop
                     RichTextBox1.Text = sb
                 Catch
@@ -405,7 +405,7 @@ Partial Public Class Form1
                     FileOpen(1, filepath.Text, OpenMode.Input)
                     Do While Not EOF(1)
                         s = LineInput(1)
-                        sb &= s & vbCrLf
+                        sb &= s & vbLf
                     Loop
                     RichTextBox1.Text = sb
                 Catch

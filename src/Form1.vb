@@ -440,12 +440,12 @@ Partial Public Class Form1
                 If Not (OpenFileDialog1.FileName = "") Then
                     Try
                         FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
-                        ' LineInput strips each line ending and a CRLF is added back. Any file
-                        ' therefore comes in with CRLF endings and a trailing break: "a" LF "b"
-                        ' loads as "a" CRLF "b" CRLF.
+                        ' LineInput strips each line ending and an LF is added back. Any file
+                        ' therefore comes in with LF endings and a trailing break: "a" CRLF "b"
+                        ' loads as "a" LF "b" LF.
                         Do Until EOF(1)
                             line = LineInput(1)
-                            TMP = TMP + line + vbCrLf
+                            TMP = TMP + line + vbLf
                         Loop
 
                         RichTextBox1.Text = TMP
@@ -499,11 +499,11 @@ Partial Public Class Form1
 
         Try
             ' Reloads the recorded file the same way Open reads it, so line endings come back as
-            ' CRLF.
+            ' LF.
             FileOpen(1, Me.filepath.Text, OpenMode.Input)
             Do Until EOF(1)
                 line = LineInput(1)
-                Tmp = Tmp + line + vbCrLf
+                Tmp = Tmp + line + vbLf
             Loop
 
             RichTextBox1.Text = Tmp

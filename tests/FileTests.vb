@@ -39,7 +39,7 @@ Public Module FileTests
     Public Sub OpenReadsTheFile()
         Dim path As String = MakeFile("open.txt", "one" & vbLf & "two")
         OpenFile(path)
-        Same("one" & vbLf & "two" & vbLf, EditorText(), "text")
+        Same("one" & vbLf & "two" & vbLf, Form1.RichTextBox1.Text, "text")
         Same(path, Form1.filepath.Text, "recorded path")
         Check(Form1.Text.StartsWith("JotPad v1.5 - ") AndAlso Form1.Text.EndsWith("open.txt"), "title " & Form1.Text)
         Check(Not Form1.SaveToolStripMenuItem.Enabled AndAlso Not Form1.Text.Contains("*"), "not clean")
@@ -92,7 +92,7 @@ Public Module FileTests
         Type("edit ")
         Check(Form1.ReloadOriginalToolStripMenuItem.Enabled, "Reload Original is not enabled by an edit")
         Form1.ReloadOriginalToolStripMenuItem.PerformClick()
-        Same("original" & vbLf, EditorText(), "text")
+        Same("original" & vbLf, Form1.RichTextBox1.Text, "text")
         Check(Not Form1.Text.Contains("*") AndAlso Not Form1.SaveToolStripMenuItem.Enabled, "not clean")
     End Sub
 
@@ -282,7 +282,7 @@ Public Module FileTests
         Same("", EditorText(), "No shows nothing")
         Answer("Yes")
         Form1.ViewConfigToolStripMenuItem.PerformClick()
-        Check(EditorText().StartsWith("JotPad v1.5 Application Configuration/Settings:"), "View Config")
+        Check(EditorText().StartsWith("JotPad v1.5 Application Configuration/Settings:") AndAlso Not Form1.RichTextBox1.Text.Contains(vbCr), "View Config")
         Check(Not Form1.Text.Contains("*"), "View Config leaves the document clean")
         Dim config As String = IO.Path.Combine(Work, "Config.ini")
         Answer("No")

@@ -84,14 +84,14 @@ Public Module FindTests
     End Sub
 
     Public Sub GotoLine()
-        Form1.RichTextBox1.Text = "one" & vbLf & "two" & vbLf & "three"
+        OpenFile(MakeFile("goto.txt", "one" & vbLf & "two" & vbLf & "three" & vbLf & "four"))
         Form1.FindToolStripMenuItem.PerformClick()
         Answer("OK")
         FormFind.GotoLine.PerformClick()
         Check(WaitFor(Function() Prompted("Error", "First type a number")), "the prompt text is taken for a number")
         FormFind.txtGotoLine.Text = "3"
         FormFind.GotoLine.PerformClick()
-        Check(WaitFor(Function() Form1.RichTextBox1.SelectionStart = 8), "caret not on line 3")
+        Check(WaitFor(Function() Form1.RichTextBox1.SelectionStart = Form1.RichTextBox1.Text.IndexOf("three")), "caret not at the start of line 3")
         Same(" 3", Form1.RTBLine.Text, "status line")
         FormFind.txtGotoLine.Text = "1000"
         Answer("No")
@@ -106,7 +106,7 @@ Public Module FindTests
     End Sub
 
     Public Sub RemoveEmptyAndDuplicateLines()
-        Form1.RichTextBox1.Text = "a" & vbLf & vbLf & "b" & vbLf & "a" & vbLf & vbLf & "A"
+        OpenFile(MakeFile("remove.txt", "a" & vbLf & vbLf & "b" & vbLf & "a" & vbLf & vbLf & "A"))
         Form1.FindToolStripMenuItem.PerformClick()
         Answer("OK")
         FormFind.FindRemoveOptButton.PerformClick()
@@ -114,7 +114,7 @@ Public Module FindTests
         FormFind.EmptyLineRemove.Checked = True
         Answer("No")
         FormFind.FindRemoveOptButton.PerformClick()
-        Same(6, Form1.RichTextBox1.Lines.Length, "No changes nothing")
+        Same(7, Form1.RichTextBox1.Lines.Length, "No changes nothing")
         Answer("Yes")
         FormFind.FindRemoveOptButton.PerformClick()
         Same("a|b|a|A", String.Join("|", Form1.RichTextBox1.Lines), "empty lines")
