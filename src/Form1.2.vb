@@ -110,7 +110,7 @@ Partial Public Class Form1
             Dim index As Integer = RichTextBox1.GetCharIndexFromPosition(pt)
             Dim line As Integer = RichTextBox1.GetLineFromCharIndex(index)
             Dim selectionLength As Integer
-            selectionLength = (RichTextBox1.SelectionStart + RichTextBox1.SelectionLength) - index
+            selectionLength = (RichTextBox1.SelectionStart + RichTextBox1.SelectedText.Length) - index
             Dim selectedText As String = RichTextBox1.Text.Substring(index, selectionLength)
             Dim RTBLnum As Integer = selectedText.Split(vbLf).Length
             RTBLine.Text = " " & (line + RTBLnum)
@@ -214,7 +214,7 @@ Partial Public Class Form1
         Dim index As Integer = RichTextBox1.GetCharIndexFromPosition(pt)
         Dim line As Integer = RichTextBox1.GetLineFromCharIndex(index)
         Dim selectionLength As Integer
-        selectionLength = (RichTextBox1.SelectionStart + RichTextBox1.SelectionLength) - index
+        selectionLength = (RichTextBox1.SelectionStart + RichTextBox1.SelectedText.Length) - index
         Dim selectedText As String = RichTextBox1.Text.Substring(index, selectionLength)
         Dim RTBLnum As Integer = selectedText.Split(vbLf).Length
         Dim words As String() = RichTextBox1.Text.Split(New Char() {" "c, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)

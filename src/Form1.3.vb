@@ -179,7 +179,7 @@ Partial Public Class Form1
             Dim cStartLine As Integer = .GetLineFromCharIndex(cStartIndex)
             ' Measured to the end of the selection, so line and column describe where the
             ' selection ends.
-            Dim pi As Integer = .SelectionStart + .SelectionLength - cStartIndex
+            Dim pi As Integer = .SelectionStart + .SelectedText.Length - cStartIndex
             Dim st As String = .Text.Substring(cStartIndex, pi)
             ' The pieces between LF characters count the lines inside st. Adding the 0-based
             ' visible line gives a 1-based line number.
@@ -193,7 +193,7 @@ Partial Public Class Form1
             Dim pTopLeft As New Point(0, 0)
             Dim cStartIndex As Integer = .GetCharIndexFromPosition(pTopLeft)
             Dim cStartLine As Integer = .GetLineFromCharIndex(cStartIndex)
-            Dim pi As Integer = .SelectionStart + .SelectionLength - cStartIndex
+            Dim pi As Integer = .SelectionStart + .SelectedText.Length - cStartIndex
             Dim st As String = .Text.Substring(cStartIndex, pi)
             Dim cSelected As Integer = st.Split(ControlChars.Lf).Length
             ' Only the four arrow keys refresh the position here. Typed text is covered by
@@ -223,7 +223,7 @@ Partial Public Class Form1
             Dim pTopLeft As New Point(0, 0)
             Dim cStartIndex As Integer = .GetCharIndexFromPosition(pTopLeft)
             Dim cStartLine As Integer = .GetLineFromCharIndex(cStartIndex)
-            Dim pi As Integer = .SelectionStart + .SelectionLength - cStartIndex
+            Dim pi As Integer = .SelectionStart + .SelectedText.Length - cStartIndex
             Dim st As String = .Text.Substring(cStartIndex, pi)
             Dim cSelected As Integer = st.Split(ControlChars.Lf).Length
             RTBLine.Text = " " & cStartLine + cSelected

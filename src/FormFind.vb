@@ -254,7 +254,7 @@ Public Class FormFind
 
             Dim length As Integer
             ' This counts from the first visible character to the end of the selection.
-            length = Form1.RichTextBox1.SelectionStart + Form1.RichTextBox1.SelectionLength - firstCharIndex
+            length = Form1.RichTextBox1.SelectionStart + Form1.RichTextBox1.SelectedText.Length - firstCharIndex
 
             selectedLineText = Form1.RichTextBox1.Text.Substring(firstCharIndex, length)
             ' This counts the line breaks in that span plus one. "a" LF "b" LF "c" gives 3.

@@ -343,7 +343,7 @@ Module Functions
 
         index = rtb.GetCharIndexFromPosition(New Point(0, 0))
         line = Form1.RichTextBox1.GetLineFromCharIndex(index)
-        col = Form1.RichTextBox1.SelectionStart + Form1.RichTextBox1.SelectionLength - index
+        col = Form1.RichTextBox1.SelectionStart + Form1.RichTextBox1.SelectedText.Length - index
 
         ' Substring needs the end of the selection to lie at or after the first visible character.
         Dim before As String = Form1.RichTextBox1.Text.Substring(index, col)

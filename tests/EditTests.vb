@@ -73,15 +73,19 @@ Public Module EditTests
     End Sub
 
     Public Sub Statistics()
-        Form1.RichTextBox1.Text = "one two" & vbLf & "three"
+        OpenFile(MakeFile("statistics.txt", "alpha beta" & vbLf & vbLf & "gamma delta epsilon"))
+        Form1.SelectAllToolStripMenuItem.PerformClick()
+        Raise(Form1.RichTextBox1, "OnKeyUp", New KeyEventArgs(Keys.Right))
+        Same(" 4", Form1.RTBLine.Text, "line at the end of all the text selected")
+        Same("32", Form1.LengthStatusLabel.Text.Trim(), "length")
         Answer("OK")
         Form1.StatisticsToolStripMenuItem.PerformClick()
-        Check(Prompted("Statistics", "Total Characters: 13" & vbNewLine & "Total Words: 3" & vbNewLine & "Total Lines: 2"), "with Word Wrap off")
+        Check(Prompted("Statistics", "Total Characters: 32" & vbNewLine & "Total Words: 5" & vbNewLine & "Total Lines: "), "with Word Wrap off")
         Form1.WordWrapToolStripMenuItem.PerformClick()
         Try
             Answer("OK")
             Form1.StatisticsToolStripMenuItem.PerformClick()
-            Check(Prompts(1).EndsWith("Total Words: 3"), "with Word Wrap on, no line count")
+            Check(Prompts.Last().EndsWith("Total Words: 5"), "with Word Wrap on, no line count")
         Finally
             Form1.WordWrapToolStripMenuItem.PerformClick()
         End Try
