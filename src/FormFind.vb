@@ -65,7 +65,7 @@ Public Class FormFind
         End If
 
         ' When the text is absent, this returns before searching, so PlaceHolder is unchanged.
-        If Not Form1.RichTextBox1.Text.Contains(txtFind.Text) Then
+        If Form1.RichTextBox1.Text.IndexOf(txtFind.Text, If(ckCaseSensitive.Checked, StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)) < 0 Then
             MessageBox.Show("The string: """ + txtFind.Text + """ could not be found.", "Not found", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Return
         End If
@@ -200,7 +200,7 @@ Public Class FormFind
         End If
     End Sub
 
-    Private Sub txtFind_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFind.KeyDown
+    Private Sub txtFind_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyData = Keys.Enter Then
             btnFindNext.PerformClick()
         End If
@@ -267,7 +267,7 @@ Public Class FormFind
                 MessageBox.Show("The line you specified is beyond the amount of lines you have within the editor currently." _
                                 + "You will be directed to the end of the document", "Line not found", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-                GoToLineAndColumn(Form1.RichTextBox1, generatedLine, 0)
+                GoToLineAndColumn(Form1.RichTextBox1, 0, Form1.RichTextBox1.TextLength)
             Else
                 ' The typed number is one-based: typing 5 goes to line index 4.
                 GoToLineAndColumn(Form1.RichTextBox1, CInt(CDbl(txtGotoLine.Text) - 1), 0)

@@ -16,8 +16,9 @@ Public Module FindTests
         Form1.RichTextBox1.Text = Sample
         Form1.RichTextBox1.Select(0, 0)
         Form1.FindToolStripMenuItem.PerformClick()
-        FindNext("alpha")
-        Selected(0, 5, "first match")
+        FormFind.txtFind.Text = "alpha"
+        Raise(FormFind.txtFind, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Selected(0, 5, "Enter in the find box: first match")
         FindNext("alpha")
         Selected(17, 5, "second match")
         FindNext("alpha")
@@ -57,6 +58,13 @@ Public Module FindTests
         FindNext("omega")
         Check(Prompted("Error", "Please enter a string value"), "empty field")
         Check(Prompted("Not found", """omega"" could not be found"), "text not in the document")
+        Form1.RichTextBox1.Text = "Alpha"
+        FindNext("alpha")
+        Selected(0, 5, "another case without Case Sensitive")
+        FormFind.ckCaseSensitive.Checked = True
+        Answer("OK")
+        FindNext("alpha")
+        Check(Prompted("Not found", """alpha"" could not be found"), "another case with Case Sensitive")
     End Sub
 
     Public Sub ReplaceAndReplaceAll()
@@ -102,7 +110,7 @@ Public Module FindTests
         Answer("OK")
         FormFind.GotoLine.PerformClick()
         Check(WaitFor(Function() Prompted("Line not found")), "no message beyond the end")
-        Check(WaitFor(Function() Form1.RichTextBox1.SelectionStart = 8), "not moved toward the end")
+        Check(WaitFor(Function() Form1.RichTextBox1.SelectionStart = Form1.RichTextBox1.TextLength), "not moved to the end")
     End Sub
 
     Public Sub RemoveEmptyAndDuplicateLines()
