@@ -410,6 +410,11 @@ Partial Public Class Form1
                             .Filter = "Text file (*.txt)|*.txt|All files (*.*)|*.*"
                             .ShowDialog()
                         End With
+                        If Not (SaveFileDialog1.FileName = "") Then
+                            FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
+                            PrintLine(1, RichTextBox1.Text)
+                            FileClose(1)
+                        End If
                         Me.Text = Me.Text.Replace("*", "")
                         SaveToolStripMenuItem.Enabled = False
                         ReloadOriginalToolStripMenuItem.Enabled = False
