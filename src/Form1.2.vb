@@ -108,6 +108,7 @@ Partial Public Class Form1
             RichTextBox1.Paste(DataFormats.GetFormat(DataFormats.Text))
             Dim pt As New Point(0, 0)
             Dim index As Integer = RichTextBox1.GetCharIndexFromPosition(pt)
+            If index > RichTextBox1.SelectionStart Then index = RichTextBox1.GetFirstCharIndexOfCurrentLine()
             Dim line As Integer = RichTextBox1.GetLineFromCharIndex(index)
             Dim selectionLength As Integer
             selectionLength = (RichTextBox1.SelectionStart + RichTextBox1.SelectedText.Length) - index
@@ -212,6 +213,7 @@ Partial Public Class Form1
     Private Sub StatisticsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatisticsToolStripMenuItem.Click
         Dim pt As New Point(0, 0)
         Dim index As Integer = RichTextBox1.GetCharIndexFromPosition(pt)
+        If index > RichTextBox1.SelectionStart Then index = RichTextBox1.GetFirstCharIndexOfCurrentLine()
         Dim line As Integer = RichTextBox1.GetLineFromCharIndex(index)
         Dim selectionLength As Integer
         selectionLength = (RichTextBox1.SelectionStart + RichTextBox1.SelectedText.Length) - index

@@ -192,6 +192,7 @@ Partial Public Class Form1
         With RichTextBox1
             Dim pTopLeft As New Point(0, 0)
             Dim cStartIndex As Integer = .GetCharIndexFromPosition(pTopLeft)
+            If cStartIndex > .SelectionStart Then cStartIndex = .GetFirstCharIndexOfCurrentLine()
             Dim cStartLine As Integer = .GetLineFromCharIndex(cStartIndex)
             Dim pi As Integer = .SelectionStart + .SelectedText.Length - cStartIndex
             Dim st As String = .Text.Substring(cStartIndex, pi)
@@ -222,6 +223,7 @@ Partial Public Class Form1
         With RichTextBox1
             Dim pTopLeft As New Point(0, 0)
             Dim cStartIndex As Integer = .GetCharIndexFromPosition(pTopLeft)
+            If cStartIndex > .SelectionStart Then cStartIndex = .GetFirstCharIndexOfCurrentLine()
             Dim cStartLine As Integer = .GetLineFromCharIndex(cStartIndex)
             Dim pi As Integer = .SelectionStart + .SelectedText.Length - cStartIndex
             Dim st As String = .Text.Substring(cStartIndex, pi)

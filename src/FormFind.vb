@@ -230,13 +230,14 @@ Public Class FormFind
             Me.Invoke(New _SubName2(AddressOf GotoLineSub), New Object() {arg})
         Else
 
-            ' Text equal to the prompt means nothing was typed.
-            If CStr(txtGotoLine.Text) = "Enter a line number..." Then
+            ' Text equal to the prompt means nothing was typed. Pasted text can hold anything, so
+            ' text that is no whole number gets the same message.
+            If CStr(txtGotoLine.Text) = "Enter a line number..." OrElse Not Integer.TryParse(txtGotoLine.Text, Nothing) Then
                 MessageBox.Show("First type a number value into the textbox, then try again.", "Error", MessageBoxButtons.OKCancel, MessageBoxIcon.Error)
                 Return
             End If
 
-            ' CInt throws on empty or non-numeric text.
+            ' Only a whole number gets here, so CInt does not throw.
             If CInt(txtGotoLine.Text) >= 1000 Then
                 Dim answer2 As Boolean
                 answer2 = MessageBox.Show("A value this high may cause the application to render unresponsive, do you want to continue? Make sure you have at least saved your work before continuing if you wish to proceed.", "Error", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.No
@@ -248,8 +249,10 @@ Public Class FormFind
             Dim selectedLineText As String
             Dim totalLineCount As Integer
 
-            ' This is the first character visible at the top-left of the editor.
+            ' This is the first character visible at the top-left of the editor, or the start of the
+            ' caret's line when the caret lies above the view.
             firstCharIndex = Form1.RichTextBox1.GetCharIndexFromPosition(New Point(0, 0))
+            If firstCharIndex > Form1.RichTextBox1.SelectionStart Then firstCharIndex = Form1.RichTextBox1.GetFirstCharIndexOfCurrentLine()
             selectedLineNumber = Form1.RichTextBox1.GetLineFromCharIndex(firstCharIndex)
 
             Dim length As Integer

@@ -11,6 +11,11 @@ Public Module EditTests
         Form1.ClearUndoMemoryToolStripMenuItem.PerformClick()
         Check(Not Form1.RichTextBox1.CanUndo, "undo memory kept")
         Same("Undo", Form1.UndoToolStripMenuItem1.Text, "context menu label")
+        ScrollPastTheCaret()
+        Type("new ")
+        ScrollPastTheCaret(True)
+        Form1.UndoToolStripMenuItem.PerformClick()
+        Check(Not EditorText().StartsWith("new "), "Undo with the caret above the view")
     End Sub
 
     Public Sub ClipboardAndSelection()
@@ -30,6 +35,10 @@ Public Module EditTests
         Same("mecopy ", EditorText(), "Paste")
         Form1.ClearClipboardToolStripMenuItem.PerformClick()
         Check(Not Clipboard.ContainsText(), "Clear Clipboard")
+        ScrollPastTheCaret()
+        Form1.ActiveControl = Nothing
+        Form1.PasteToolStripMenuItem.PerformClick()
+        Check(EditorText().StartsWith("line 1" & vbLf), "Paste of an empty clipboard with the caret above the view")
     End Sub
 
     Public Sub ConvertItemsToList()
@@ -89,6 +98,10 @@ Public Module EditTests
         Finally
             Form1.WordWrapToolStripMenuItem.PerformClick()
         End Try
+        ScrollPastTheCaret()
+        Answer("OK")
+        Form1.StatisticsToolStripMenuItem.PerformClick()
+        Check(Prompted("Statistics", "Total Lines: 200"), "with the caret above the view")
     End Sub
 
     Public Sub StatusBarLineColumnLength()
@@ -105,6 +118,9 @@ Public Module EditTests
         Form1.RichTextBox1.Select(4, 0)
         Raise(Form1.RichTextBox1, "OnKeyUp", New KeyEventArgs(Keys.Right))
         Same(" 2", Form1.RTBColumn.Text, "column after an arrow key")
+        ScrollPastTheCaret()
+        Raise(Form1.RichTextBox1, "OnKeyUp", New KeyEventArgs(Keys.Up))
+        Same(" 1", Form1.RTBLine.Text, "line with the caret above the view")
     End Sub
 
 End Module

@@ -111,6 +111,14 @@ Public Module FindTests
         FormFind.GotoLine.PerformClick()
         Check(WaitFor(Function() Prompted("Line not found")), "no message beyond the end")
         Check(WaitFor(Function() Form1.RichTextBox1.SelectionStart = Form1.RichTextBox1.TextLength), "not moved to the end")
+        FormFind.txtGotoLine.Text = "x1"
+        Answer("OK")
+        FormFind.GotoLine.PerformClick()
+        Check(WaitFor(Function() Prompts.Where(Function(p) p.Contains("First type a number")).Count() = 2), "a text that is no number")
+        ScrollPastTheCaret()
+        FormFind.txtGotoLine.Text = "150"
+        FormFind.GotoLine.PerformClick()
+        Check(WaitFor(Function() Form1.RichTextBox1.SelectionStart = Form1.RichTextBox1.Text.IndexOf("line 150")), "caret above the view")
     End Sub
 
     Public Sub RemoveEmptyAndDuplicateLines()

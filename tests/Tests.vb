@@ -166,6 +166,19 @@ Module Tests
         target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
+    ''' <summary>Turns the mouse wheel until the caret lies above the view, after putting 200 lines in the editor with the caret at their start unless the text is kept.</summary>
+    Public Sub ScrollPastTheCaret(Optional ByVal keepText As Boolean = False)
+        If Not keepText Then
+            Form1.RichTextBox1.Text = String.Join(vbLf, Enumerable.Range(1, 200).Select(Function(i) "line " & i))
+            Form1.RichTextBox1.Select(0, 0)
+        End If
+        Application.DoEvents()
+        For turn As Integer = 1 To 20
+            Raise(Form1.RichTextBox1, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, -120))
+        Next
+        Check(Form1.RichTextBox1.GetCharIndexFromPosition(New Point(0, 0)) > Form1.RichTextBox1.SelectionStart, "the wheel does not scroll past the caret")
+    End Sub
+
     ''' <summary>The editor's text with its line breaks as LF.</summary>
     Public Function EditorText() As String
         Return Form1.RichTextBox1.Text.Replace(vbCr, "")
