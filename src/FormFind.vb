@@ -80,8 +80,8 @@ Public Class FormFind
 
             ' The next downward search starts one character past the start of the current
             ' selection, so the match just found is not found again. A match at 10 makes the next
-            ' search start at 11.
-            PlaceHolder = Form1.RichTextBox1.SelectionStart + 1
+            ' search start at 11. It never starts past the end of the text, where Find throws.
+            PlaceHolder = Math.Min(Form1.RichTextBox1.SelectionStart + 1, Form1.RichTextBox1.TextLength)
             If index < 0 Then
                 Dim answer = MessageBox.Show("There are no more occurances of the text " + txtFind.Text + vbCrLf + "or the text does not exist in the document. Would you like to start from the beginning of the document?", "Not found", MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                                              MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes
@@ -102,10 +102,11 @@ Public Class FormFind
             SearchOption = SearchOption Or RichTextBoxFinds.Reverse
 
             ' With Reverse, this finds the last match lying between 0 and PlaceHolder, which moves
-            ' the search upward.
+            ' the search upward. The range ends at the start of the current match, so the next
+            ' search finds the one before it.
             index = Form1.RichTextBox1.Find(txtFind.Text, 0, PlaceHolder, SearchOption)
             If index >= 0 Then Form1.RichTextBox1.Select(index, txtFind.Text.Length)
-            PlaceHolder = Form1.RichTextBox1.SelectionStart + 1
+            PlaceHolder = Form1.RichTextBox1.SelectionStart + 0
             If index < 0 Then
                 Dim answer = MessageBox.Show("There are no more occurances of the text " + txtFind.Text + vbCrLf + "or the text does not exist in the document. Would you like to start from the beginning of the document?", "Not found", MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                 MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes

@@ -36,6 +36,11 @@ Public Module FindTests
         FormFind.searchdown.Checked = True
         FindNext("delta")
         Selected(23, 5, "down from the caret")
+        FormFind.searchup.Checked = True
+        FindNext("l")
+        Selected(18, 1, "up for one character")
+        FindNext("l")
+        Selected(1, 1, "up again for one character")
     End Sub
 
     Public Sub FindWholeWordAndCase()
@@ -162,9 +167,10 @@ Public Module FindTests
         Form1.QuickSearchButton.PerformClick()
         Selected(0, 5, "wrapped")
         Form1.QuickSearchUpRB.Checked = True
-        Answer("No")
+        Answer("Yes")
         Form1.QuickSearchButton.PerformClick()
         Check(Prompted("Not found"), "nothing above the first match")
+        Selected(29, 5, "wrapped up to the last match")
         Form1.QuickFindExitButton.PerformClick()
         Check(Not Form1.Panel1.Visible, "the panel stays")
         Form1.QuickSearchDownRB.Checked = True
