@@ -8,14 +8,16 @@ Partial Public Class Form1
             SaveAsToolStripMenuItem.PerformClick()
         Else
             If File.Exists(Me.filepath.Text) Then
-                Functions.WriteTextFile()
+                ' Save As marks the document clean itself, and only when it wrote the file.
+                If Functions.WriteTextFile() Then
+                    SaveToolStripMenuItem.Enabled = False
+                    Me.Text = Me.Text.Replace("*", "")
+                    ReloadOriginalToolStripMenuItem.Enabled = False
+                End If
             Else
                 SaveAsToolStripMenuItem.PerformClick()
             End If
         End If
-        SaveToolStripMenuItem.Enabled = False
-        Me.Text = Me.Text.Replace("*", "")
-        ReloadOriginalToolStripMenuItem.Enabled = False
     End Sub
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click

@@ -148,8 +148,10 @@ Partial Public Class Form1
                         ' Opens the dialog at the root of the system drive. A system folder of
                         ' "C:\Windows\System32" splits to "C:", giving "C:\".
                         SaveFileDialog1.InitialDirectory = Split(Environment.GetFolderPath(Environment.SpecialFolder.System), "\")(0) + "\"
-                        SaveFileDialog1.ShowDialog()
-                        If Not (SaveFileDialog1.FileName = "") Then
+                        ' Cancelling the dialog cancels the close, as Cancel in the prompt does.
+                        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+                            e.Cancel = True
+                        ElseIf Not (SaveFileDialog1.FileName = "") Then
                             ' File number 1 is shared by every handler here, so it has to be
                             ' closed before another FileOpen(1, ...) call. PrintLine ends the
                             ' written text with a line break.
@@ -158,7 +160,7 @@ Partial Public Class Form1
                             FileClose(1)
                         End If
                     Else
-                        Functions.WriteTextFile()
+                        If Not Functions.WriteTextFile() Then e.Cancel = True
                     End If
                 Case Windows.Forms.DialogResult.No
 
@@ -211,7 +213,8 @@ Partial Public Class Form1
                             files = e.Data.GetData(DataFormats.FileDrop)
                             If filepath.Text = "filepath" Then
                                 SaveFileDialog1.Filter = "Text file (*.txt)|*.txt|All files (*.*)|*.*"
-                                SaveFileDialog1.ShowDialog()
+                                ' A cancelled save keeps the current document, as Cancel does.
+                                If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
                                 If Not (SaveFileDialog1.FileName = "") Then
                                     FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
                                     PrintLine(1, RichTextBox1.Text)
@@ -219,9 +222,15 @@ Partial Public Class Form1
                                 End If
                             Else
                                 If File.Exists(filepath.Text) Then
-                                    Functions.WriteTextFile()
+                                    If Not Functions.WriteTextFile() Then Exit Sub
+                                Else
+                                    ' As in New, Yes for a file gone from disk leaves everything as it is.
+                                    Exit Sub
                                 End If
                             End If
+                            ' The file is read before the path and title change, so a file that
+                            ' cannot be read leaves the current document as it was.
+                            RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(files(0))
                             SaveToolStripMenuItem.Enabled = False
                             Me.Text = Me.Text.Replace("*", "")
                             ReloadOriginalToolStripMenuItem.Enabled = False
@@ -234,9 +243,9 @@ Partial Public Class Form1
                             Dim f = full.Substring(full.LastIndexOf("\"c) + 1)
                             Me.Text = Functions.AppInfo + " - " + f
 
-                            RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(files(0))
                         Case Windows.Forms.DialogResult.No
                             files = e.Data.GetData(DataFormats.FileDrop)
+                            RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(files(0))
                             Me.filepath.Text = files(0)
                             SaveToolStripMenuItem.Enabled = False
                             Me.Text = Me.Text.Replace("*", "")
@@ -245,7 +254,6 @@ Partial Public Class Form1
                             Dim full = files(0)
                             Dim f = full.Substring(full.LastIndexOf("\"c) + 1)
                             Me.Text = Functions.AppInfo + " - " + f
-                            RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(files(0))
 
                         Case Windows.Forms.DialogResult.Cancel
                             ' Cancel keeps the current document and does not load the dropped
@@ -268,8 +276,9 @@ Partial Public Class Form1
                 End If
 
             End If
-        Catch ex As IO.IOException
-
+        Catch ex As Exception
+            ' A folder, or a file that cannot be read, is reported and nothing else changes.
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -369,11 +378,10 @@ Partial Public Class Form1
                 End If
                 Dim sc As MsgBoxResult = MessageBox.Show("Do you want to save the curent document first?", "Important", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If sc = Windows.Forms.DialogResult.Yes Then
-                    ' The text is saved and cleared only if the file still exists on disk.
-                    ' Otherwise Yes leaves everything as it is.
-                    If File.Exists(filepath.Text) Then
+                    ' The text is saved and cleared only if the file still exists on disk and
+                    ' was written. Otherwise Yes leaves everything as it is.
+                    If File.Exists(filepath.Text) AndAlso Functions.WriteTextFile() Then
                         Me.Text = Functions.AppInfo
-                        Functions.WriteTextFile()
                         RichTextBox1.Text = ""
                         filepath.Text = "filepath"
                         SaveToolStripMenuItem.Enabled = False
@@ -408,7 +416,8 @@ Partial Public Class Form1
                             .InitialDirectory = "sdf"
                             .FileName = ""
                             .Filter = "Text file (*.txt)|*.txt|All files (*.*)|*.*"
-                            .ShowDialog()
+                            ' A cancelled save keeps the current document, as Cancel does.
+                            If .ShowDialog() <> DialogResult.OK Then Exit Sub
                         End With
                         If Not (SaveFileDialog1.FileName = "") Then
                             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -419,7 +428,10 @@ Partial Public Class Form1
                         SaveToolStripMenuItem.Enabled = False
                         ReloadOriginalToolStripMenuItem.Enabled = False
                     ElseIf File.Exists(filepath.Text) Then
-                        Functions.WriteTextFile()
+                        If Not Functions.WriteTextFile() Then Exit Sub
+                    Else
+                        ' As in New, Yes for a file gone from disk leaves everything as it is.
+                        Exit Sub
                     End If
 
 
@@ -454,11 +466,7 @@ Partial Public Class Form1
                         Loop
 
                         RichTextBox1.Text = TMP
-                    Catch
-                    Finally
-                        ' Runs whether or not reading succeeded. It releases file number 1 and
-                        ' attaches the chosen path to the editor.
-                        FileClose(1)
+                        ' Only a file read to its end is attached to the editor.
                         Dim full = OpenFileDialog1.FileName
                         Dim f = full.Substring(full.LastIndexOf("\"c) + 1)
                         Me.Text = Functions.AppInfo + " - " + f
@@ -466,6 +474,11 @@ Partial Public Class Form1
                         SaveToolStripMenuItem.Enabled = False
                         Me.Text = Me.Text.Replace("*", "")
                         ReloadOriginalToolStripMenuItem.Enabled = False
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message)
+                    Finally
+                        ' Runs whether or not reading succeeded. It releases file number 1.
+                        FileClose(1)
                     End Try
 
                 End If
@@ -512,7 +525,10 @@ Partial Public Class Form1
             Loop
 
             RichTextBox1.Text = Tmp
-        Catch
+        Catch ex As Exception
+            ' A file that cannot be read leaves the edits and the unsaved state as they are.
+            MessageBox.Show(ex.Message)
+            Exit Sub
         Finally
             FileClose(1)
         End Try

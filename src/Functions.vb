@@ -21,20 +21,20 @@ Module Functions
 
     ''' <summary>
     ''' Writes the editor text to the path held in the filepath label, not to the dialog's FileName,
-    ''' so callers must set filepath.Text first.
+    ''' so callers must set filepath.Text first. Returns True when the text was written.
     ''' </summary>
-    Public Sub WriteTextFile()
+    Public Function WriteTextFile() As Boolean
         Dim TextFileLocation As String = Form1.SaveFileDialog1.FileName
         Dim shortFileName As String = TextFileLocation.Substring(TextFileLocation.LastIndexOf("\"c) + 1)
         StringForTextFile = Form1.RichTextBox1.Text
         ' The existing file is deleted before writing; if the delete throws, the method returns
-        ' and nothing is written.
+        ' False and nothing is written.
         If IO.File.Exists(Form1.filepath.Text) Then
             Try
                 My.Computer.FileSystem.DeleteFile(Form1.filepath.Text)
             Catch ex As Exception
                 MessageBox.Show("Unable to replace the file. File may have been currupted or is attributed to prevent being modified. " & ex.ToString, "   Save Failure           ", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
+                Return False
             End Try
         End If
         Try
@@ -42,10 +42,12 @@ Module Functions
             Dim x As System.IO.TextWriter = New System.IO.StreamWriter(Form1.filepath.Text)
             x.Write(StringForTextFile)
             x.Close()
+            Return True
         Catch ex As Exception
             MessageBox.Show("Unable to write the file. " & ex.ToString, "   File wasn't written          ", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, 0)
+            Return False
         End Try
-    End Sub
+    End Function
 
     ' Config Save
     Public Sub SaveDefaultConfig()
@@ -362,7 +364,7 @@ Module Functions
 
     ''' <summary>
     ''' A "*" in the window title marks unsaved changes. Yes saves, No discards and Cancel leaves
-    ''' the document untouched.
+    ''' the document untouched, as does Yes when the save is cancelled or fails.
     ''' </summary>
     Public Sub HTMLTemplate()
         ' HTML Template
@@ -375,12 +377,14 @@ Module Functions
                 ' As is used.
                 If Form1.filepath.Text = "filepath" Then
                     Form1.SaveAsToolStripMenuItem.PerformClick()
+                    If Form1.SaveToolStripMenuItem.Enabled Then Exit Sub
                 Else
                     If IO.File.Exists(Form1.filepath.Text) Then
-                        WriteTextFile()
+                        If Not WriteTextFile() Then Exit Sub
                     Else
                         ' File doesn't exist, do a SaveAs instead
                         Form1.SaveAsToolStripMenuItem.PerformClick()
+                        If Form1.SaveToolStripMenuItem.Enabled Then Exit Sub
                     End If
                 End If
                 Form1.SaveToolStripMenuItem.Enabled = False
@@ -427,12 +431,14 @@ Module Functions
             If selection = MsgBoxResult.Yes Then
                 If Form1.filepath.Text = "filepath" Then
                     Form1.SaveAsToolStripMenuItem.PerformClick()
+                    If Form1.SaveToolStripMenuItem.Enabled Then Exit Sub
                 Else
                     If IO.File.Exists(Form1.filepath.Text) Then
-                        WriteTextFile()
+                        If Not WriteTextFile() Then Exit Sub
                     Else
                         ' File doesn't exist, do a SaveAs instead
                         Form1.SaveAsToolStripMenuItem.PerformClick()
+                        If Form1.SaveToolStripMenuItem.Enabled Then Exit Sub
                     End If
                 End If
                 Form1.SaveToolStripMenuItem.Enabled = False

@@ -27,6 +27,9 @@ Public Module CloseTests
         Form1.Close()
         Check(Form1.Visible AndAlso EditorText() = "keep me", "Cancel closes the window")
         Check(Prompted("Important", "Do you want to save the current document first?"), "no save prompt")
+        Answer("Yes", "Cancel")
+        Form1.Close()
+        Check(Form1.Visible AndAlso EditorText() = "keep me", "a cancelled Save As closes the window")
         Dim path As String = MakeFile("close.txt", "old")
         Form1.filepath.Text = path
         Dim window As Form1 = Form1
@@ -44,7 +47,7 @@ Public Module CloseTests
         window = Form1
         window.Close()
         Check(window.IsDisposed, "a clean document does not close")
-        Check(Prompts.Count = 3, "extra prompts")
+        Check(Prompts.Count = 5, "extra prompts")
     End Sub
 
     Public Sub ExitAndEscape()
