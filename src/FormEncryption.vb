@@ -71,9 +71,10 @@ Public Class FormEncryption
         Return bytReturn
     End Function
 
-    Private Sub EncryptOrDecryptFile(ByVal strInputFile As String, ByVal _
+    ' Returns True when the output file was written.
+    Private Function EncryptOrDecryptFile(ByVal strInputFile As String, ByVal _
         strOutputFile As String, ByVal bytKey() As Byte, ByVal _
-        bytIV() As Byte, ByVal Direction As CryptoAction)
+        bytIV() As Byte, ByVal Direction As CryptoAction) As Boolean
 
         If System.IO.File.Exists(strOutputFile) Then
 
@@ -81,7 +82,7 @@ Public Class FormEncryption
                    " already exists. Do you want to overwrite it?", "Information", MessageBoxButtons.YesNo, _
                    MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = DialogResult.No Then
                 Me.Close()
-                Exit Sub
+                Return False
             End If
 
         End If
@@ -128,11 +129,11 @@ Public Class FormEncryption
             objCryptoStream.Close()
             fsInput.Close()
             fsOutput.Close()
-            ' Removes the original encrypted file
+            ' Removes the original encrypted file after a decryption
 
             Dim [OF] As String = OpenedFile.Text
 
-            If REncrypted.Checked = True Then
+            If REncrypted.Checked = True AndAlso Direction = CryptoAction.ActionDecrypt Then
                 If System.IO.File.Exists([OF]) Then
                     System.IO.File.Delete([OF])
                 End If
@@ -152,6 +153,7 @@ Public Class FormEncryption
                     MessageBoxDefaultButton.Button1)
                 Me.Close()
             End If
+            Return True
         Catch ex As System.Exception
             If Err.Number = 53 Then
 
@@ -159,28 +161,31 @@ Public Class FormEncryption
                     "are correct and if the file exists.", "Invalid Path or Filename", MessageBoxButtons.OK, _
                     MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             Else
-                fsInput.Close()
-                fsOutput.Close()
+                ' A stream that could not be opened is Nothing.
+                If fsInput IsNot Nothing Then fsInput.Close()
+                If fsOutput IsNot Nothing Then fsOutput.Close()
                 If Direction = CryptoAction.ActionDecrypt Then
                     MessageBox.Show("Please check to make sure that you entered the correct password.", "Invalid Password", _
                         MessageBoxButtons.OK, MessageBoxIcon.Warning, _
                         MessageBoxDefaultButton.Button1)
-                    txtPassEncrypt.Text = ""
+                    txtPassDecrypt.Text = ""
                     If System.IO.File.Exists(Me.txtDestinationDecrypt.Text) Then
 
                         System.IO.File.Delete(Me.txtDestinationDecrypt.Text)
 
                     End If
-                    Exit Sub
+                    Return False
                 Else
                     MessageBox.Show("There was an error in decrypting the specified file.", "Invalid File", _
                         MessageBoxButtons.OK, MessageBoxIcon.Warning, _
                         MessageBoxDefaultButton.Button1)
                 End If
-                System.IO.File.Delete(Me.txtDestinationDecrypt.Text)
+                ' Removes what the failed encryption wrote.
+                If System.IO.File.Exists(strOutputFile) Then System.IO.File.Delete(strOutputFile)
             End If
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Sub Encrypt()
 
@@ -235,15 +240,15 @@ Public Class FormEncryption
 
 
     End Sub
-    Sub EncryptFile()
+    Function EncryptFile() As Boolean
 
         Dim bytKey() As Byte = CreateKey(Me.txtPassEncrypt.Text)
         Dim bytIV() As Byte = CreateIV(Me.txtPassEncrypt.Text)
 
-        EncryptOrDecryptFile(strFileToEncrypt, _
+        Return EncryptOrDecryptFile(strFileToEncrypt, _
                 Me.txtDestinationEncrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
 
-    End Sub
+    End Function
 
     Sub DecryptFile()
 
@@ -287,7 +292,8 @@ Public Class FormEncryption
             MessageBox.Show("Export has been successfully created in " & System.IO.Directory.GetCurrentDirectory(), "Information", MessageBoxButtons.OK, _
                    MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Encrypt()
-            EncryptFile()
+            ' The original is kept when nothing was encrypted.
+            If Not EncryptFile() Then Exit Sub
             Dim i2 As String = Form1.filepath.Text
 
             If RUnencrypted.Checked = True Then
@@ -298,7 +304,7 @@ Public Class FormEncryption
             End If
         Else
             Encrypt()
-            EncryptFile()
+            If Not EncryptFile() Then Exit Sub
             Try
 
 
@@ -312,6 +318,7 @@ Public Class FormEncryption
                 End If
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
@@ -346,6 +353,8 @@ Public Class FormEncryption
             OpenedFile.Text = files(i)
             strFileToDecrypt = files(i)
         End If
+        ' Only a name that ends in ".encrypted" has an output name; Decrypt refuses any other.
+        If Not strFileToDecrypt.EndsWith(".encrypted") Then Exit Sub
         Dim lastSlash As Integer = 0
         Dim idx As Integer = 0
         Do Until strFileToDecrypt.IndexOf("\"c, idx) = -1

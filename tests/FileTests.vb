@@ -232,6 +232,30 @@ Public Module FileTests
         Dim encrypted As String = IO.Path.Combine(Work, "refuse_txt.encrypted")
         Check(IO.File.Exists(encrypted) AndAlso IO.File.Exists(path), "No: encrypted without removing the original")
         Check(Not IO.File.Exists(IO.Path.Combine(Work, "Key Backups", "Key2.txt")), "No writes a key backup")
+        Form1.PasswordEncryptDecryptToolStripMenuItem.PerformClick()
+        FormEncryption.txtPassEncrypt.Text = "a"
+        FormEncryption.txtPassEncryptConfirm.Text = "a"
+        FormEncryption.RUnencrypted.Checked = True
+        Answer("No", "No")
+        FormEncryption.BtnEncrypt.PerformClick()
+        Check(IO.File.Exists(path), "No to overwriting the encrypted file removes the original")
+
+        Form1.PasswordEncryptDecryptToolStripMenuItem.PerformClick()
+        FormEncryption.TabControl1.SelectedTab = FormEncryption.DecryptTab
+        Answer("file:" & encrypted)
+        FormEncryption.OpenDecrypt.PerformClick()
+        FormEncryption.REncrypted.Checked = True
+        FormEncryption.TabControl1.SelectedTab = FormEncryption.EncryptTab
+        FormEncryption.txtPassEncrypt.Text = "a"
+        FormEncryption.txtPassEncryptConfirm.Text = "a"
+        Using hold As New IO.FileStream(encrypted, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            Answer("No", "Yes", "OK")
+            FormEncryption.BtnEncrypt.PerformClick()
+        End Using
+        Check(Prompted("Invalid File") AndAlso IO.File.Exists(path), "a failed encryption removes the file chosen to decrypt to")
+        Answer("No", "OK")
+        FormEncryption.BtnEncrypt.PerformClick()
+        Check(IO.File.Exists(encrypted), "an encryption removes the file chosen to decrypt")
         IO.File.Delete(path)
 
         Form1.PasswordEncryptDecryptToolStripMenuItem.PerformClick()
@@ -246,6 +270,11 @@ Public Module FileTests
         FormEncryption.BtnDecrypt.PerformClick()
         Check(Prompted("Invalid Password"), "a wrong password is not reported")
         Check(Not IO.File.Exists(path), "a wrong password leaves an output file")
+        Raise(FormEncryption.FiletoDecrypt, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {IO.Path.Combine(IO.Path.GetTempPath(), "a.txt")}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        FormEncryption.txtPassDecrypt.Text = "a"
+        Answer("OK")
+        FormEncryption.BtnDecrypt.PerformClick()
+        Check(Prompted("Invalid File", "does not match the valid file format"), "a dropped file with a short name that is no encrypted file")
     End Sub
 
     Public Sub SimpleEncryptNeedsAFileOnDisk()
