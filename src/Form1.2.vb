@@ -62,7 +62,8 @@ Partial Public Class Form1
         If Not Directory.Exists("Key Backups") Then
             Directory.CreateDirectory("Key Backups")
         End If
-        System.Diagnostics.Process.Start("Explorer.exe", System.Windows.Forms.Application.StartupPath + "\Key Backups")
+        ' The key backups are written under the working folder, so that is the folder shown.
+        System.Diagnostics.Process.Start("Explorer.exe", Directory.GetCurrentDirectory() + "\Key Backups")
     End Sub
 
     Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click

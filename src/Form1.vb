@@ -102,9 +102,9 @@ Partial Public Class Form1
 
         End If
 
-        If AllowDragDropToolStripMenuItem.Checked = True Then
+        If AutoSelectionToolStripMenuItem.Checked = True Then
             Me.RichTextBox1.AutoWordSelection = True
-        ElseIf AllowDragDropToolStripMenuItem.Checked = False Then
+        ElseIf AutoSelectionToolStripMenuItem.Checked = False Then
             Me.RichTextBox1.AutoWordSelection = False
         End If
 

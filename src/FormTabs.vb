@@ -22,10 +22,12 @@ Public Class FormTabs
     End Sub
 
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TabSpaceSelectNum.KeyPress
-        If e.KeyChar = TabSpacingNumbers Then
+        ' Only the digits 2 to 9 and Backspace reach the box.
+        If TabSpacingNumbers.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
+        Else
+            e.Handled = False
         End If
-        e.Handled = False
     End Sub
 
     Private Sub DefaultTabSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultTabBtnConfig.Click

@@ -319,9 +319,10 @@ Module Functions
 
             Catch xx As Exception
                 ' Reached when the file can't be opened or the font can't be built; the program
-                ' opens its startup folder in Explorer and exits whatever button is pressed.
+                ' opens the folder that holds Config.ini in Explorer and exits whatever button is
+                ' pressed.
                 MessageBox.Show("There was an issue in loading your configuration file. You may have corrupt settings. This problem may be fixed by deleting config.ini and restarting the application", "Config Error", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
-                Dim sFilePath As String = Application.StartupPath
+                Dim sFilePath As String = IO.Directory.GetCurrentDirectory
                 System.Diagnostics.Process.Start("Explorer.exe", sFilePath)
                 Application.Exit()
             End Try
