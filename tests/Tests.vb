@@ -166,6 +166,11 @@ Module Tests
         target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
+    ''' <summary>Drops a file, as the file manager hands its path, onto a control.</summary>
+    Public Sub DropFile(ByVal target As Control, ByVal path As String)
+        Raise(target, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {path}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+    End Sub
+
     ''' <summary>Turns the mouse wheel until the caret lies above the view, after putting 200 lines in the editor with the caret at their start unless the text is kept.</summary>
     Public Sub ScrollPastTheCaret(Optional ByVal keepText As Boolean = False)
         If Not keepText Then
