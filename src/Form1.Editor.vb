@@ -19,11 +19,11 @@ Partial Public Class Form1
         ToLowercaseToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub ReverseTextToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReverseTextToolStripMenuItem1.Click
+    Private Sub ReverseTextToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReverseTextToolStripMenuItem1.Click
         ReverseTextToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub AddCurrentDatetimeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrentDateTimeToolStripMenuItem1.Click
+    Private Sub CurrentDateTimeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrentDateTimeToolStripMenuItem1.Click
         CurrentDateTimeToolStripMenuItem.PerformClick()
     End Sub
 
@@ -64,14 +64,14 @@ Partial Public Class Form1
         If e.Control AndAlso e.KeyCode = Keys.V Then 'these mods are disabled right now
         End If
     End Sub
-    Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles QuickSearchTextArea.KeyDown
+    Private Sub QuickSearchTextArea_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles QuickSearchTextArea.KeyDown
         ' Only a plain Enter runs the search; Enter with a modifier does nothing here.
         If e.KeyData = Keys.Enter Then
             QuickSearchButton.PerformClick()
         Else
         End If
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuickFindExitButton.Click
+    Private Sub QuickFindExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuickFindExitButton.Click
         'Closes Quick Search
         Panel1.Visible = False 'Makes the Quick Search region visible or not
         RichTextBox1.Focus() 'Focuses on the rich textbox 1
@@ -188,7 +188,7 @@ Partial Public Class Form1
             RTBColumn.Text = " " & pi - st.LastIndexOf(vbLf)
         End With
     End Sub
-    Private Sub RichTextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyUp
+    Private Sub RichTextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyUp
         With RichTextBox1
             Dim pTopLeft As New Point(0, 0)
             Dim cStartIndex As Integer = .GetCharIndexFromPosition(pTopLeft)

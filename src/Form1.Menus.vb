@@ -42,13 +42,13 @@ Partial Public Class Form1
         End With
     End Sub
 
-    Private Sub EncryptToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleEncryptToolStripMenuItem.Click
+    Private Sub SimpleEncryptToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleEncryptToolStripMenuItem.Click
         If File.Exists(Me.filepath.Text) Then
             File.Encrypt(Me.filepath.Text)
         End If
     End Sub
 
-    Private Sub DecryptToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleDecryptToolStripMenuItem.Click
+    Private Sub SimpleDecryptToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleDecryptToolStripMenuItem.Click
         If File.Exists(Me.filepath.Text) Then
             File.Decrypt(Me.filepath.Text)
         End If
@@ -315,7 +315,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub TopMenuBarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopBarToolStripMenuItem.Click
+    Private Sub TopBarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TopBarToolStripMenuItem.Click
         Dim menuBarBackBrush As New ColorDialog
         If (menuBarBackBrush.ShowDialog() <> System.Windows.Forms.DialogResult.OK) Then
             menuBarBackBrush.Color = MenuStrip1.BackColor
@@ -324,7 +324,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub BottomStatusBarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BottomBarToolStripMenuItem.Click
+    Private Sub BottomBarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BottomBarToolStripMenuItem.Click
         Dim statusBarBackBrush As New ColorDialog
         If (statusBarBackBrush.ShowDialog() <> System.Windows.Forms.DialogResult.OK) Then
             statusBarBackBrush.Color = StatusStrip1.BackColor
@@ -461,7 +461,7 @@ Partial Public Class Form1
         FormTabs.ShowDialog()
     End Sub
 
-    Private Sub VisitWEBsite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VisitWebsiteToolStripMenuItem.Click
+    Private Sub VisitWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VisitWebsiteToolStripMenuItem.Click
         System.Diagnostics.Process.Start(Functions.MyWebsiteURL)
     End Sub
 
@@ -469,7 +469,7 @@ Partial Public Class Form1
         System.Diagnostics.Process.Start(Functions.MyContactURL)
     End Sub
 
-    Private Sub DonateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DonateToolStripMenuItem1.Click
+    Private Sub DonateToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DonateToolStripMenuItem1.Click
         System.Diagnostics.Process.Start("http://donations.example/donate.php")
     End Sub
 

@@ -58,8 +58,8 @@ Public Class FormAutoSort
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim ParThread As New Thread(AddressOf AutoSort)
-        ParThread.Start()
+        Dim SortThread As New Thread(AddressOf AutoSort)
+        SortThread.Start()
     End Sub
 
     Private Sub OtherRB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherRB.CheckedChanged

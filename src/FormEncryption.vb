@@ -131,11 +131,11 @@ Public Class FormEncryption
             fsOutput.Close()
             ' Removes the original encrypted file after a decryption
 
-            Dim [OF] As String = OpenedFile.Text
+            Dim encryptedFile As String = OpenedFile.Text
 
             If REncrypted.Checked = True AndAlso Direction = CryptoAction.ActionDecrypt Then
-                If System.IO.File.Exists([OF]) Then
-                    System.IO.File.Delete([OF])
+                If System.IO.File.Exists(encryptedFile) Then
+                    System.IO.File.Delete(encryptedFile)
                 End If
 
             End If
@@ -283,22 +283,22 @@ Public Class FormEncryption
                 i += 1
             End While
             'Anti-Overwrite the file and new number is created if the file already exists
-            Dim text As New System.IO.StreamWriter("Key Backups\Key" & i & ".txt")
-            text.WriteLine("File: " & Form1.Text.Replace(Functions.AppInfo & " - ", ""))
-            text.WriteLine("Your Key: " & txtPassEncrypt.Text)
+            Dim keyFile As New System.IO.StreamWriter("Key Backups\Key" & i & ".txt")
+            keyFile.WriteLine("File: " & Form1.Text.Replace(Functions.AppInfo & " - ", ""))
+            keyFile.WriteLine("Your Key: " & txtPassEncrypt.Text)
             'Write 
-            text.Close()
+            keyFile.Close()
             'Close
             MessageBox.Show("Export has been successfully created in " & System.IO.Directory.GetCurrentDirectory(), "Information", MessageBoxButtons.OK, _
                    MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Encrypt()
             ' The original is kept when nothing was encrypted.
             If Not EncryptFile() Then Exit Sub
-            Dim i2 As String = Form1.filepath.Text
+            Dim unencryptedFile As String = Form1.filepath.Text
 
             If RUnencrypted.Checked = True Then
-                If System.IO.File.Exists(i2) Then
-                    System.IO.File.Delete(i2)
+                If System.IO.File.Exists(unencryptedFile) Then
+                    System.IO.File.Delete(unencryptedFile)
                 End If
 
             End If
@@ -308,11 +308,11 @@ Public Class FormEncryption
             Try
 
 
-                Dim i2 As String = Form1.filepath.Text
+                Dim unencryptedFile As String = Form1.filepath.Text
 
                 If RUnencrypted.Checked = True Then
-                    If System.IO.File.Exists(i2) Then
-                        System.IO.File.Delete(i2)
+                    If System.IO.File.Exists(unencryptedFile) Then
+                        System.IO.File.Delete(unencryptedFile)
                     End If
 
                 End If

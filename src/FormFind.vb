@@ -7,7 +7,7 @@ Public Class FormFind
 
 #Region "Events"
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGotoLine.KeyPress
+    Private Sub txtGotoLine_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGotoLine.KeyPress
 
         ' Typed text is black; the prompt text is gray.
         txtGotoLine.ForeColor = Color.Black
@@ -22,7 +22,7 @@ Public Class FormFind
         End If
 
     End Sub
-    Private Sub frmFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.TopMost = True
         txtFind.Focus()
         Me.txtGotoLine.ForeColor = Color.Gray
@@ -43,12 +43,12 @@ Public Class FormFind
         NumLinesMax.Text = Form1.RichTextBox1.Lines.Length.ToString
     End Sub
 
-    Private Sub frmFind_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
+    Private Sub FormFind_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         ' The form dims while another window is active.
         Me.Opacity = 0.75
     End Sub
 
-    Private Sub frmFind_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FormFind_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Opacity values of 1 or more give a fully opaque form.
         Me.Opacity = 100
     End Sub
@@ -57,7 +57,7 @@ Public Class FormFind
 
 #Region "Find Text"
 
-    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindNext.Click
+    Private Sub btnFindNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindNext.Click
 
         If txtFind.Text = "" Then
             MessageBox.Show("Please enter a string value to search first.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -172,18 +172,18 @@ Public Class FormFind
         End If
     End Sub
 
-    Private Sub BtnReplaceAll_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReplaceAll.Click
+    Private Sub BtnReplaceAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReplaceAll.Click
         ' The thread only hands the work back through Invoke. Replacing and the message boxes run
         ' on the UI thread.
-        Dim Name = New Threading.Thread(AddressOf ReplaceAll)
-        Name.Start()
+        Dim ReplaceAllThread = New Threading.Thread(AddressOf ReplaceAll)
+        ReplaceAllThread.Start()
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindbtnCancel.Click
+    Private Sub FindbtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindbtnCancel.Click
         Me.Close()
     End Sub
 
-    Private Sub txtFind_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFind.KeyDown
+    Private Sub txtFind_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFind.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             btnFindNext.PerformClick()

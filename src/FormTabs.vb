@@ -15,13 +15,13 @@ Public Class FormTabs
 
     End Sub
 
-    Private Sub SetValue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabSpaceSetValue.Click
+    Private Sub TabSpaceSetValue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabSpaceSetValue.Click
         ' Closing leaves the chosen value in TabSpaceSelectNum; this handler stores it nowhere
         ' else.
         Me.Close()
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TabSpaceSelectNum.KeyPress
+    Private Sub TabSpaceSelectNum_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TabSpaceSelectNum.KeyPress
         ' Only the digits 2 to 9 and Backspace reach the box.
         If TabSpacingNumbers.IndexOf(e.KeyChar) = -1 Then
             e.Handled = True
@@ -30,7 +30,7 @@ Public Class FormTabs
         End If
     End Sub
 
-    Private Sub DefaultTabSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultTabBtnConfig.Click
+    Private Sub DefaultTabBtnConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultTabBtnConfig.Click
         ' Resets to the designer default of 4 before closing, so the control holds the default
         ' afterwards.
         TabSpaceSelectNum.Value = 4
