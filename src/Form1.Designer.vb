@@ -77,17 +77,17 @@ Partial Public Class Form1
     Friend WithEvents fontsize As System.Windows.Forms.Label
     Friend WithEvents filepath As System.Windows.Forms.Label
     Friend WithEvents fonttype As System.Windows.Forms.Label
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents QuickSearchPanel As System.Windows.Forms.Panel
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents WordWrapStatusIndicator As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents AlwaysOnTopStatusIndicator As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents LineStatusCaption As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents RTBLine As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ToolStatusStripLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ColumnStatusCaption As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents RTBColumn As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents LengthStatusCaption As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents LengthStatusLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents QuickSearchButton As System.Windows.Forms.Button
     Friend WithEvents QuickSearchUpRB As System.Windows.Forms.RadioButton
@@ -150,11 +150,11 @@ Partial Public Class Form1
     Friend WithEvents ClearClipboardToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents OpenLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenLinkSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents DeselectAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SelectAllToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DeselectAllToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UselessPanel As System.Windows.Forms.Panel
+    Friend WithEvents MenuBorderPanel As System.Windows.Forms.Panel
     Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TemplatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HTMLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

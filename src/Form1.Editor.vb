@@ -55,7 +55,7 @@ Partial Public Class Form1
         ' Without a selection, the previous search text is kept, so Ctrl+F can repeat the last
         ' search.
         If e.Control AndAlso e.KeyCode = Keys.F Then 'quicksearch stuff
-            Panel1.Visible = True 'make quicksearch region visible
+            QuickSearchPanel.Visible = True 'make quicksearch region visible
             If RichTextBox1.SelectedText.Length > 0 Then 'if text is selected, put it into the quick find textbox
                 QuickSearchTextArea.Text = RichTextBox1.SelectedText
             End If
@@ -73,7 +73,7 @@ Partial Public Class Form1
     End Sub
     Private Sub QuickFindExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuickFindExitButton.Click
         'Closes Quick Search
-        Panel1.Visible = False 'Makes the Quick Search region visible or not
+        QuickSearchPanel.Visible = False 'Makes the Quick Search region visible or not
         RichTextBox1.Focus() 'Focuses on the rich textbox 1
     End Sub
     Private Sub QuickSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuickSearchButton.Click

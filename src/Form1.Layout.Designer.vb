@@ -98,16 +98,16 @@ Partial Class Form1
         Me.WordWrapStatusIndicator = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel6 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.AlwaysOnTopStatusIndicator = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.ToolStripStatusLabel4 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.LineStatusCaption = New System.Windows.Forms.ToolStripStatusLabel()
         Me.RTBLine = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.ToolStatusStripLabel5 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ColumnStatusCaption = New System.Windows.Forms.ToolStripStatusLabel()
         Me.RTBColumn = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.ToolStripStatusLabel5 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.LengthStatusCaption = New System.Windows.Forms.ToolStripStatusLabel()
         Me.LengthStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.OpenLinkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
+        Me.OpenLinkSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.UndoToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.RedoToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
@@ -143,7 +143,7 @@ Partial Class Form1
         Me.fontsize = New System.Windows.Forms.Label()
         Me.filepath = New System.Windows.Forms.Label()
         Me.fonttype = New System.Windows.Forms.Label()
-        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.QuickSearchPanel = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.QuickFindExitButton = New System.Windows.Forms.Button()
         Me.QuickSearchTextArea = New System.Windows.Forms.TextBox()
@@ -151,11 +151,11 @@ Partial Class Form1
         Me.QuickSearchDownRB = New System.Windows.Forms.RadioButton()
         Me.QuickSearchButton = New System.Windows.Forms.Button()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
-        Me.UselessPanel = New System.Windows.Forms.Panel()
+        Me.MenuBorderPanel = New System.Windows.Forms.Panel()
         Me.MenuStrip1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
         Me.ContextMenuStrip1.SuspendLayout()
-        Me.Panel1.SuspendLayout()
+        Me.QuickSearchPanel.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
@@ -720,7 +720,7 @@ Partial Class Form1
         '
         Me.StatusStrip1.AutoSize = False
         Me.StatusStrip1.BackColor = System.Drawing.SystemColors.Control
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.ToolStripStatusLabel2, Me.ToolStripStatusLabel3, Me.WordWrapStatusIndicator, Me.ToolStripStatusLabel6, Me.AlwaysOnTopStatusIndicator, Me.ToolStripStatusLabel4, Me.RTBLine, Me.ToolStatusStripLabel5, Me.RTBColumn, Me.ToolStripStatusLabel5, Me.LengthStatusLabel})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.ToolStripStatusLabel2, Me.ToolStripStatusLabel3, Me.WordWrapStatusIndicator, Me.ToolStripStatusLabel6, Me.AlwaysOnTopStatusIndicator, Me.LineStatusCaption, Me.RTBLine, Me.ColumnStatusCaption, Me.RTBColumn, Me.LengthStatusCaption, Me.LengthStatusLabel})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 399)
         Me.StatusStrip1.MinimumSize = New System.Drawing.Size(645, 22)
         Me.StatusStrip1.Name = "StatusStrip1"
@@ -766,13 +766,13 @@ Partial Class Form1
         Me.AlwaysOnTopStatusIndicator.Size = New System.Drawing.Size(24, 17)
         Me.AlwaysOnTopStatusIndicator.Text = "Off"
         '
-        'ToolStripStatusLabel4
+        'LineStatusCaption
         '
-        Me.ToolStripStatusLabel4.Name = "ToolStripStatusLabel4"
-        Me.ToolStripStatusLabel4.Size = New System.Drawing.Size(264, 17)
-        Me.ToolStripStatusLabel4.Spring = True
-        Me.ToolStripStatusLabel4.Text = "Line:"
-        Me.ToolStripStatusLabel4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LineStatusCaption.Name = "LineStatusCaption"
+        Me.LineStatusCaption.Size = New System.Drawing.Size(264, 17)
+        Me.LineStatusCaption.Spring = True
+        Me.LineStatusCaption.Text = "Line:"
+        Me.LineStatusCaption.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'RTBLine
         '
@@ -780,11 +780,11 @@ Partial Class Form1
         Me.RTBLine.Size = New System.Drawing.Size(10, 17)
         Me.RTBLine.Text = " "
         '
-        'ToolStatusStripLabel5
+        'ColumnStatusCaption
         '
-        Me.ToolStatusStripLabel5.Name = "ToolStatusStripLabel5"
-        Me.ToolStatusStripLabel5.Size = New System.Drawing.Size(53, 17)
-        Me.ToolStatusStripLabel5.Text = "Column:"
+        Me.ColumnStatusCaption.Name = "ColumnStatusCaption"
+        Me.ColumnStatusCaption.Size = New System.Drawing.Size(53, 17)
+        Me.ColumnStatusCaption.Text = "Column:"
         '
         'RTBColumn
         '
@@ -792,11 +792,11 @@ Partial Class Form1
         Me.RTBColumn.Size = New System.Drawing.Size(10, 17)
         Me.RTBColumn.Text = " "
         '
-        'ToolStripStatusLabel5
+        'LengthStatusCaption
         '
-        Me.ToolStripStatusLabel5.Name = "ToolStripStatusLabel5"
-        Me.ToolStripStatusLabel5.Size = New System.Drawing.Size(47, 17)
-        Me.ToolStripStatusLabel5.Text = "Length:"
+        Me.LengthStatusCaption.Name = "LengthStatusCaption"
+        Me.LengthStatusCaption.Size = New System.Drawing.Size(47, 17)
+        Me.LengthStatusCaption.Text = "Length:"
         '
         'LengthStatusLabel
         '
@@ -822,7 +822,7 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenLinkToolStripMenuItem, Me.ToolStripSeparator11, Me.UndoToolStripMenuItem1, Me.RedoToolStripMenuItem1, Me.ToolStripSeparator10, Me.CutToolStripMenuItem1, Me.CopyToolStripMenuItem1, Me.PasteToolStripMenuItem1, Me.SelectAllToolStripMenuItem1, Me.DeselectAllToolStripMenuItem1, Me.FindToolStripMenuItem1, Me.OptionsToolStripMenuItem1, Me.ToolStripSeparator9, Me.SortToolStripMenuItem1, Me.GotoToolStripMenuItem1, Me.SelectionToolStripMenuItem1, Me.CurrentDateTimeToolStripMenuItem1, Me.ZoomFactorToolStripMenuItem1, Me.StatisticsToolStripMenuItem1})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenLinkToolStripMenuItem, Me.OpenLinkSeparator, Me.UndoToolStripMenuItem1, Me.RedoToolStripMenuItem1, Me.ToolStripSeparator10, Me.CutToolStripMenuItem1, Me.CopyToolStripMenuItem1, Me.PasteToolStripMenuItem1, Me.SelectAllToolStripMenuItem1, Me.DeselectAllToolStripMenuItem1, Me.FindToolStripMenuItem1, Me.OptionsToolStripMenuItem1, Me.ToolStripSeparator9, Me.SortToolStripMenuItem1, Me.GotoToolStripMenuItem1, Me.SelectionToolStripMenuItem1, Me.CurrentDateTimeToolStripMenuItem1, Me.ZoomFactorToolStripMenuItem1, Me.StatisticsToolStripMenuItem1})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(174, 396)
         '
@@ -832,10 +832,10 @@ Partial Class Form1
         Me.OpenLinkToolStripMenuItem.Size = New System.Drawing.Size(173, 22)
         Me.OpenLinkToolStripMenuItem.Text = "Open Link"
         '
-        'ToolStripSeparator11
+        'OpenLinkSeparator
         '
-        Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
-        Me.ToolStripSeparator11.Size = New System.Drawing.Size(170, 6)
+        Me.OpenLinkSeparator.Name = "OpenLinkSeparator"
+        Me.OpenLinkSeparator.Size = New System.Drawing.Size(170, 6)
         '
         'UndoToolStripMenuItem1
         '
@@ -1065,21 +1065,21 @@ Partial Class Form1
         Me.fonttype.TabIndex = 5
         Me.fonttype.Text = "fonttype"
         '
-        'Panel1
+        'QuickSearchPanel
         '
-        Me.Panel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackColor = System.Drawing.SystemColors.ControlLightLight
-        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel1.Controls.Add(Me.Label1)
-        Me.Panel1.Controls.Add(Me.QuickFindExitButton)
-        Me.Panel1.Controls.Add(Me.QuickSearchTextArea)
-        Me.Panel1.Controls.Add(Me.QuickSearchUpRB)
-        Me.Panel1.Controls.Add(Me.QuickSearchDownRB)
-        Me.Panel1.Controls.Add(Me.QuickSearchButton)
-        Me.Panel1.Location = New System.Drawing.Point(387, 24)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(283, 62)
-        Me.Panel1.TabIndex = 6
+        Me.QuickSearchPanel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.QuickSearchPanel.BackColor = System.Drawing.SystemColors.ControlLightLight
+        Me.QuickSearchPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.QuickSearchPanel.Controls.Add(Me.Label1)
+        Me.QuickSearchPanel.Controls.Add(Me.QuickFindExitButton)
+        Me.QuickSearchPanel.Controls.Add(Me.QuickSearchTextArea)
+        Me.QuickSearchPanel.Controls.Add(Me.QuickSearchUpRB)
+        Me.QuickSearchPanel.Controls.Add(Me.QuickSearchDownRB)
+        Me.QuickSearchPanel.Controls.Add(Me.QuickSearchButton)
+        Me.QuickSearchPanel.Location = New System.Drawing.Point(387, 24)
+        Me.QuickSearchPanel.Name = "QuickSearchPanel"
+        Me.QuickSearchPanel.Size = New System.Drawing.Size(283, 62)
+        Me.QuickSearchPanel.TabIndex = 6
         '
         'Label1
         '
@@ -1142,16 +1142,16 @@ Partial Class Form1
         '
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
         '
-        'UselessPanel
+        'MenuBorderPanel
         '
-        Me.UselessPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.MenuBorderPanel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.UselessPanel.BackColor = System.Drawing.SystemColors.ActiveCaptionText
-        Me.UselessPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.UselessPanel.Location = New System.Drawing.Point(1, 24)
-        Me.UselessPanel.Name = "UselessPanel"
-        Me.UselessPanel.Size = New System.Drawing.Size(668, 1)
-        Me.UselessPanel.TabIndex = 8
+        Me.MenuBorderPanel.BackColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.MenuBorderPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.MenuBorderPanel.Location = New System.Drawing.Point(1, 24)
+        Me.MenuBorderPanel.Name = "MenuBorderPanel"
+        Me.MenuBorderPanel.Size = New System.Drawing.Size(668, 1)
+        Me.MenuBorderPanel.TabIndex = 8
         '
         'Form1
         '
@@ -1159,8 +1159,8 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(669, 421)
-        Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.UselessPanel)
+        Me.Controls.Add(Me.QuickSearchPanel)
+        Me.Controls.Add(Me.MenuBorderPanel)
         Me.Controls.Add(Me.RichTextBox1)
         Me.Controls.Add(Me.filepath)
         Me.Controls.Add(Me.fonttype)
@@ -1177,8 +1177,8 @@ Partial Class Form1
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         Me.ContextMenuStrip1.ResumeLayout(False)
-        Me.Panel1.ResumeLayout(False)
-        Me.Panel1.PerformLayout()
+        Me.QuickSearchPanel.ResumeLayout(False)
+        Me.QuickSearchPanel.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

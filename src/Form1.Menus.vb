@@ -255,12 +255,12 @@ Partial Public Class Form1
             WordWrapStatusIndicator.Text = "Off"
             RTBLine.Visible = True
             RTBColumn.Visible = True
-            ToolStripStatusLabel4.Visible = True
-            ToolStatusStripLabel5.Visible = True
-            ToolStripStatusLabel5.Spring = False
-            ToolStripStatusLabel5.TextAlign = ContentAlignment.MiddleLeft
+            LineStatusCaption.Visible = True
+            ColumnStatusCaption.Visible = True
+            LengthStatusCaption.Spring = False
+            LengthStatusCaption.TextAlign = ContentAlignment.MiddleLeft
             Functions.LineStatusInfo()
-            Panel1.Location = New Point((Me.MenuStrip1.Width - (Me.Panel1.Width - 30)), Panel1.Location.Y)
+            QuickSearchPanel.Location = New Point((Me.MenuStrip1.Width - (Me.QuickSearchPanel.Width - 30)), QuickSearchPanel.Location.Y)
         Else
             RichTextBox1.WordWrap = True
             WordWrapToolStripMenuItem.Checked = True
@@ -269,11 +269,11 @@ Partial Public Class Form1
             RTBColumn.Text = ""
             RTBLine.Visible = False
             RTBColumn.Visible = False
-            ToolStripStatusLabel4.Visible = False
-            ToolStatusStripLabel5.Visible = False
-            ToolStripStatusLabel5.Spring = True
-            ToolStripStatusLabel5.TextAlign = ContentAlignment.MiddleRight
-            Panel1.Location = New Point((Me.MenuStrip1.Width - (Me.Panel1.Width + 30)), Panel1.Location.Y)
+            LineStatusCaption.Visible = False
+            ColumnStatusCaption.Visible = False
+            LengthStatusCaption.Spring = True
+            LengthStatusCaption.TextAlign = ContentAlignment.MiddleRight
+            QuickSearchPanel.Location = New Point((Me.MenuStrip1.Width - (Me.QuickSearchPanel.Width + 30)), QuickSearchPanel.Location.Y)
         End If
     End Sub
 
@@ -487,7 +487,7 @@ Partial Public Class Form1
         If RichTextBox1.SelectedText.StartsWith("www.") AndAlso RichTextBox1.SelectedText.Length > 6 Then
             'show open link if selectedtext is a url
             OpenLinkToolStripMenuItem.Visible = True
-            ToolStripSeparator11.Visible = True
+            OpenLinkSeparator.Visible = True
             Dim words As String()
             If RichTextBox1.SelectedText.Contains(" ") = True Then
                 words = RichTextBox1.SelectedText.Split(New Char() {" "c})
@@ -496,7 +496,7 @@ Partial Public Class Form1
         ElseIf (RichTextBox1.SelectedText.Contains("http")) AndAlso (RichTextBox1.SelectedText.Contains("://")) AndAlso (RichTextBox1.SelectedText.Contains(".")) Then
             'show open link if selected text is a url
             OpenLinkToolStripMenuItem.Visible = True
-            ToolStripSeparator11.Visible = True
+            OpenLinkSeparator.Visible = True
             Dim words2 As String()
             If RichTextBox1.SelectedText.Contains(" ") = True Then
                 words2 = RichTextBox1.SelectedText.Split(New Char() {" "c})
@@ -505,7 +505,7 @@ Partial Public Class Form1
         Else
             'hide open link option if selectedText isn't a url
             OpenLinkToolStripMenuItem.Visible = False
-            ToolStripSeparator11.Visible = False
+            OpenLinkSeparator.Visible = False
         End If
     End Sub
 

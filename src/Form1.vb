@@ -42,7 +42,7 @@ Partial Public Class Form1
         Me.CreatorHomepageToolStripMenuItem.Text = Functions.Creator + " Homepage"
         Me.VisitWebsiteToolStripMenuItem.Text = "Visit " + Functions.WebsiteName
 
-        Panel1.Visible = False
+        QuickSearchPanel.Visible = False
 
         Functions.LineStatusInfo()
         ReloadOriginalToolStripMenuItem.Enabled = False
@@ -71,26 +71,26 @@ Partial Public Class Form1
         If WordWrapToolStripMenuItem.Checked = True Then
             Me.RTBLine.Visible = False
             Me.RTBColumn.Visible = False
-            Me.ToolStripStatusLabel4.Visible = False
-            Me.ToolStripStatusLabel5.Spring = False
-            Me.ToolStripStatusLabel5.TextAlign = ContentAlignment.MiddleRight
-            Me.ToolStripStatusLabel5.Spring = True
+            Me.LineStatusCaption.Visible = False
+            Me.LengthStatusCaption.Spring = False
+            Me.LengthStatusCaption.TextAlign = ContentAlignment.MiddleRight
+            Me.LengthStatusCaption.Spring = True
 
             Me.WordWrapStatusIndicator.Text = "On"
             Functions.LineStatusInfo()
 
             ' Keeps the panel near the right edge of the menu strip. An 800-pixel strip and a
             ' 120-pixel panel give x = 800 - 143 = 657.
-            Me.Panel1.Location = New Point(MenuStrip1.Width - (Panel1.Width + 23), Panel1.Location.Y)
+            Me.QuickSearchPanel.Location = New Point(MenuStrip1.Width - (QuickSearchPanel.Width + 23), QuickSearchPanel.Location.Y)
 
         ElseIf WordWrapToolStripMenuItem.Checked = False Then
             Me.RTBLine.Text = " 1"
             Me.RTBColumn.Text = " 1"
             Me.RTBLine.Visible = True
             Me.RTBColumn.Visible = True
-            Me.ToolStripStatusLabel4.Visible = True
-            Me.ToolStatusStripLabel5.Visible = True
-            Me.ToolStripStatusLabel5.TextAlign = ContentAlignment.MiddleLeft
+            Me.LineStatusCaption.Visible = True
+            Me.ColumnStatusCaption.Visible = True
+            Me.LengthStatusCaption.TextAlign = ContentAlignment.MiddleLeft
 
             Me.WordWrapStatusIndicator.Text = "Off"
         End If

@@ -24,7 +24,7 @@ Partial Class FormTabs
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormTabs))
         Me.TabSpaceSelectNum = New System.Windows.Forms.NumericUpDown
-        Me.Label3 = New System.Windows.Forms.Label
+        Me.TabSpacingLabel = New System.Windows.Forms.Label
         Me.TabSpaceSetValue = New System.Windows.Forms.Button
         Me.DefaultTabBtnConfig = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
@@ -41,15 +41,15 @@ Partial Class FormTabs
         Me.TabSpaceSelectNum.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.TabSpaceSelectNum.Value = New Decimal(New Integer() {4, 0, 0, 0})
         '
-        'Label3
+        'TabSpacingLabel
         '
-        Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(22, 18)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(39, 13)
-        Me.Label3.TabIndex = 1
-        Me.Label3.Text = "Label3"
-        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.TabSpacingLabel.AutoSize = True
+        Me.TabSpacingLabel.Location = New System.Drawing.Point(22, 18)
+        Me.TabSpacingLabel.Name = "TabSpacingLabel"
+        Me.TabSpacingLabel.Size = New System.Drawing.Size(39, 13)
+        Me.TabSpacingLabel.TabIndex = 1
+        Me.TabSpacingLabel.Text = "Label3"
+        Me.TabSpacingLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TabSpaceSetValue
         '
@@ -96,7 +96,7 @@ Partial Class FormTabs
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DefaultTabBtnConfig)
         Me.Controls.Add(Me.TabSpaceSetValue)
-        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.TabSpacingLabel)
         Me.Controls.Add(Me.TabSpaceSelectNum)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -112,7 +112,7 @@ Partial Class FormTabs
 
     End Sub
     Friend WithEvents TabSpaceSelectNum As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TabSpacingLabel As System.Windows.Forms.Label
     Friend WithEvents TabSpaceSetValue As System.Windows.Forms.Button
     Friend WithEvents DefaultTabBtnConfig As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -4,7 +4,7 @@ Public Class FormTabs
 
     Private Sub FormTabs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Overwrites the designer placeholder text "Label3".
-        Label3.Text = "Tab spacing is the number of spaces to use when the" & vbCrLf & _
+        TabSpacingLabel.Text = "Tab spacing is the number of spaces to use when the" & vbCrLf & _
                       "tab key is pressed."
         If TabSpaceSelectNum.Value <> 4 Then
             Exit Sub

@@ -156,7 +156,7 @@ Public Module FindTests
         Form1.RichTextBox1.Focus()
         Form1.RichTextBox1.Select(6, 4)
         Raise(Form1.RichTextBox1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
-        Check(Form1.Panel1.Visible, "Ctrl+F does not show the panel")
+        Check(Form1.QuickSearchPanel.Visible, "Ctrl+F does not show the panel")
         Same("beta", Form1.QuickSearchTextArea.Text, "the selection is not taken")
         Form1.QuickSearchTextArea.Text = "alpha"
         Form1.QuickSearchButton.PerformClick()
@@ -172,7 +172,7 @@ Public Module FindTests
         Check(Prompted("Not found"), "nothing above the first match")
         Selected(29, 5, "wrapped up to the last match")
         Form1.QuickFindExitButton.PerformClick()
-        Check(Not Form1.Panel1.Visible, "the panel stays")
+        Check(Not Form1.QuickSearchPanel.Visible, "the panel stays")
         Form1.QuickSearchDownRB.Checked = True
     End Sub
 
