@@ -111,7 +111,7 @@ Partial Public Class Form1
             ' it. Wrapping upward restarts the range at the end of the text.
             a = RichTextBox1.Find(QuickSearchTextArea.Text, 0, PlaceHolder, c)
             If a >= 0 Then RichTextBox1.Select(a, QuickSearchTextArea.Text.Length)
-            PlaceHolder = RichTextBox1.SelectionStart + 0
+            PlaceHolder = RichTextBox1.SelectionStart
             If a < 0 Then
                 If MessageBox.Show("There are no more occurances of the text " & QuickSearchTextArea.Text & vbNewLine & "or the text does not exist in the document. Would you like to start from the beginning of the document?", "Not found", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                     PlaceHolder = RichTextBox1.TextLength

@@ -164,7 +164,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CurrentDateTimeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrentDateTimeToolStripMenuItem.Click
-        RichTextBox1.SelectedText = FormatDateTime((Now))
+        RichTextBox1.SelectedText = FormatDateTime(Now)
     End Sub
 
     Private Sub FindToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindToolStripMenuItem.Click
@@ -214,20 +214,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub StatisticsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatisticsToolStripMenuItem.Click
-        Dim pt As New Point(0, 0)
-        Dim index As Integer = RichTextBox1.GetCharIndexFromPosition(pt)
-        If index > RichTextBox1.SelectionStart Then index = RichTextBox1.GetFirstCharIndexOfCurrentLine()
-        Dim line As Integer = RichTextBox1.GetLineFromCharIndex(index)
-        Dim selectionLength As Integer
-        selectionLength = (RichTextBox1.SelectionStart + RichTextBox1.SelectedText.Length) - index
-        Dim selectedText As String = RichTextBox1.Text.Substring(index, selectionLength)
-        Dim RTBLnum As Integer = selectedText.Split(vbLf).Length
         Dim words As String() = RichTextBox1.Text.Split(New Char() {" "c, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
         Dim charac As Integer = RichTextBox1.TextLength
         Dim linesCount As Integer = RichTextBox1.Lines.Length
-        Dim wordCount As Integer = CInt(words.Count.ToString())
-        Dim lines As String = "Total Characters: " & charac & vbNewLine & "Total Words: " & wordCount & vbNewLine & "Total Lines: " & linesCount
-        Dim info As String = "Total Characters: " & charac & vbNewLine & "Total Words: " & wordCount
+        Dim wordCount As Integer = words.Length
         If WordWrapToolStripMenuItem.Checked = True Then
             MessageBox.Show("Total Characters: " & charac & vbNewLine & "Total Words: " & wordCount, "Statistics", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
@@ -488,19 +478,11 @@ Partial Public Class Form1
             'show open link if selectedtext is a url
             OpenLinkToolStripMenuItem.Visible = True
             OpenLinkSeparator.Visible = True
-            Dim words As String()
-            If RichTextBox1.SelectedText.Contains(" ") = True Then
-                words = RichTextBox1.SelectedText.Split(New Char() {" "c})
-            End If
             OpenLinkToolStripMenuItem.Text = "Open " + RichTextBox1.SelectedText.Trim
         ElseIf (RichTextBox1.SelectedText.Contains("http")) AndAlso (RichTextBox1.SelectedText.Contains("://")) AndAlso (RichTextBox1.SelectedText.Contains(".")) Then
             'show open link if selected text is a url
             OpenLinkToolStripMenuItem.Visible = True
             OpenLinkSeparator.Visible = True
-            Dim words2 As String()
-            If RichTextBox1.SelectedText.Contains(" ") = True Then
-                words2 = RichTextBox1.SelectedText.Split(New Char() {" "c})
-            End If
             OpenLinkToolStripMenuItem.Text = "Open " + RichTextBox1.SelectedText.Trim
         Else
             'hide open link option if selectedText isn't a url

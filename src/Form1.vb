@@ -452,38 +452,34 @@ Partial Public Class Form1
         OpenFileDialog1.Filter = "All Files |*.*"
 
         OpenFileDialog1.ShowDialog()
-        With OpenFileDialog1
-            If True Then
-                If Not (OpenFileDialog1.FileName = "") Then
-                    Try
-                        FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
-                        ' LineInput strips each line ending and an LF is added back. Any file
-                        ' therefore comes in with LF endings and a trailing break: "a" CRLF "b"
-                        ' loads as "a" LF "b" LF.
-                        Do Until EOF(1)
-                            line = LineInput(1)
-                            TMP = TMP + line + vbLf
-                        Loop
+        If Not (OpenFileDialog1.FileName = "") Then
+            Try
+                FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
+                ' LineInput strips each line ending and an LF is added back. Any file
+                ' therefore comes in with LF endings and a trailing break: "a" CRLF "b"
+                ' loads as "a" LF "b" LF.
+                Do Until EOF(1)
+                    line = LineInput(1)
+                    TMP = TMP + line + vbLf
+                Loop
 
-                        RichTextBox1.Text = TMP
-                        ' Only a file read to its end is attached to the editor.
-                        Dim full = OpenFileDialog1.FileName
-                        Dim f = full.Substring(full.LastIndexOf("\"c) + 1)
-                        Me.Text = Functions.AppInfo + " - " + f
-                        Me.filepath.Text = OpenFileDialog1.FileName
-                        SaveToolStripMenuItem.Enabled = False
-                        Me.Text = Me.Text.Replace("*", "")
-                        ReloadOriginalToolStripMenuItem.Enabled = False
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        ' Runs whether or not reading succeeded. It releases file number 1.
-                        FileClose(1)
-                    End Try
+                RichTextBox1.Text = TMP
+                ' Only a file read to its end is attached to the editor.
+                Dim full = OpenFileDialog1.FileName
+                Dim f = full.Substring(full.LastIndexOf("\"c) + 1)
+                Me.Text = Functions.AppInfo + " - " + f
+                Me.filepath.Text = OpenFileDialog1.FileName
+                SaveToolStripMenuItem.Enabled = False
+                Me.Text = Me.Text.Replace("*", "")
+                ReloadOriginalToolStripMenuItem.Enabled = False
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            Finally
+                ' Runs whether or not reading succeeded. It releases file number 1.
+                FileClose(1)
+            End Try
 
-                End If
-            End If
-        End With
+        End If
         Me.LengthStatusLabel.Text = " " + CStr(Me.RichTextBox1.TextLength)
 
     End Sub

@@ -345,13 +345,12 @@ Public Class FormEncryption
     End Sub
 
     Private Sub FiletoDecrypt_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FiletoDecrypt.DragDrop
-        Dim i As Integer = Nothing
         FiletoDecrypt.AllowDrop = True
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim files() As String = CType(e.Data.GetData(DataFormats.FileDrop), String())
-            FiletoDecrypt.Text = files(i)
-            OpenedFile.Text = files(i)
-            strFileToDecrypt = files(i)
+            FiletoDecrypt.Text = files(0)
+            OpenedFile.Text = files(0)
+            strFileToDecrypt = files(0)
         End If
         ' Only a name that ends in ".encrypted" has an output name; Decrypt refuses any other.
         If Not strFileToDecrypt.EndsWith(".encrypted") Then Exit Sub

@@ -106,7 +106,7 @@ Public Class FormFind
             ' search finds the one before it.
             index = Form1.RichTextBox1.Find(txtFind.Text, 0, PlaceHolder, SearchOption)
             If index >= 0 Then Form1.RichTextBox1.Select(index, txtFind.Text.Length)
-            PlaceHolder = Form1.RichTextBox1.SelectionStart + 0
+            PlaceHolder = Form1.RichTextBox1.SelectionStart
             If index < 0 Then
                 Dim answer = MessageBox.Show("There are no more occurances of the text " + txtFind.Text + vbCrLf + "or the text does not exist in the document. Would you like to start from the beginning of the document?", "Not found", MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                 MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes
@@ -161,7 +161,7 @@ Public Class FormFind
                 Form1.RichTextBox1.SelectedText = txtReplace.Text
                 ' The next Find starts from the selection the replacement leaves. The loop ends
                 ' only when Find returns -1.
-                PlaceHolder = Form1.RichTextBox1.SelectionStart + 0
+                PlaceHolder = Form1.RichTextBox1.SelectionStart
                 singlecount += 1
             Loop
             If singlecount = 0 Then
@@ -213,8 +213,8 @@ Public Class FormFind
 #Region "Goto Line"
     Private Sub GoToLineAndColumn(ByVal RTB As RichTextBox, ByVal Line As Integer, ByVal Column As Integer)
         Dim Chr As Integer = 0
-        For inc As Double = 0 To Line - 1
-            Chr += Form1.RichTextBox1.Lines(CInt(inc)).Length + 1
+        For inc As Integer = 0 To Line - 1
+            Chr += Form1.RichTextBox1.Lines(inc).Length + 1
         Next
         Form1.RTBLine.Text = " " + txtGotoLine.Text
         Form1.RichTextBox1.Focus()
@@ -233,7 +233,7 @@ Public Class FormFind
 
             ' Text equal to the prompt means nothing was typed. Pasted text can hold anything, so
             ' text that is no whole number gets the same message.
-            If CStr(txtGotoLine.Text) = "Enter a line number..." OrElse Not Integer.TryParse(txtGotoLine.Text, Nothing) Then
+            If txtGotoLine.Text = "Enter a line number..." OrElse Not Integer.TryParse(txtGotoLine.Text, Nothing) Then
                 MessageBox.Show("First type a number value into the textbox, then try again.", "Error", MessageBoxButtons.OKCancel, MessageBoxIcon.Error)
                 Return
             End If
@@ -245,36 +245,19 @@ Public Class FormFind
                 If answer2 Then Return
             End If
 
-            Dim firstCharIndex As Integer
-            Dim selectedLineNumber As Integer
-            Dim selectedLineText As String
             Dim totalLineCount As Integer
-
-            ' This is the first character visible at the top-left of the editor, or the start of the
-            ' caret's line when the caret lies above the view.
-            firstCharIndex = Form1.RichTextBox1.GetCharIndexFromPosition(New Point(0, 0))
-            If firstCharIndex > Form1.RichTextBox1.SelectionStart Then firstCharIndex = Form1.RichTextBox1.GetFirstCharIndexOfCurrentLine()
-            selectedLineNumber = Form1.RichTextBox1.GetLineFromCharIndex(firstCharIndex)
-
-            Dim length As Integer
-            ' This counts from the first visible character to the end of the selection.
-            length = Form1.RichTextBox1.SelectionStart + Form1.RichTextBox1.SelectedText.Length - firstCharIndex
-
-            selectedLineText = Form1.RichTextBox1.Text.Substring(firstCharIndex, length)
-            ' This counts the line breaks in that span plus one. "a" LF "b" LF "c" gives 3.
-            Dim generatedLine As Integer = selectedLineText.Split(CChar(vbLf)).Length
-            totalLineCount = CInt(Form1.RichTextBox1.Lines.Length.ToString)
+            totalLineCount = Form1.RichTextBox1.Lines.Length
 
             ' The typed number is compared with the total line count, which is the same value
             ' shown in NumLinesMax.
-            If CDbl(txtGotoLine.Text) > totalLineCount Then
+            If CInt(txtGotoLine.Text) > totalLineCount Then
                 MessageBox.Show("The line you specified is beyond the amount of lines you have within the editor currently." _
                                 + "You will be directed to the end of the document", "Line not found", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                 GoToLineAndColumn(Form1.RichTextBox1, 0, Form1.RichTextBox1.TextLength)
             Else
                 ' The typed number is one-based: typing 5 goes to line index 4.
-                GoToLineAndColumn(Form1.RichTextBox1, CInt(CDbl(txtGotoLine.Text) - 1), 0)
+                GoToLineAndColumn(Form1.RichTextBox1, CInt(txtGotoLine.Text) - 1, 0)
             End If
 
         End If
@@ -286,17 +269,17 @@ Public Class FormFind
 
     Private Sub txtGotoLine_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGotoLine.GotFocus
         ' The prompt is cleared on focus so typing starts from an empty box.
-        If CStr(txtGotoLine.Text) = "Enter a line number..." Then
+        If txtGotoLine.Text = "Enter a line number..." Then
             Me.txtGotoLine.Text = ""
             Me.txtGotoLine.ForeColor = Color.Gray
-        ElseIf CStr(txtGotoLine.Text) <> "Enter a line number..." Then
+        ElseIf txtGotoLine.Text <> "Enter a line number..." Then
             Me.txtGotoLine.ForeColor = Color.Black
         End If
     End Sub
 
     Private Sub txtGotoLine_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGotoLine.LostFocus
         ' The prompt comes back only when the box is left empty.
-        If CStr(txtGotoLine.Text) = "" Then
+        If txtGotoLine.Text = "" Then
             Me.txtGotoLine.Text = "Enter a line number..."
             Me.txtGotoLine.ForeColor = Color.Gray
         End If
@@ -321,7 +304,7 @@ Public Class FormFind
             If answer = Windows.Forms.DialogResult.Yes Then
                 ' RichTextBox text uses LF line breaks, so RemoveEmptyEntries drops every empty
                 ' line. Lines holding only spaces are kept.
-                Form1.RichTextBox1.Lines = Form1.RichTextBox1.Text.Split(New Char() {CChar(vbLf)}, StringSplitOptions.RemoveEmptyEntries)
+                Form1.RichTextBox1.Lines = Form1.RichTextBox1.Text.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
                 ' Distinct compares lines case-sensitively, as the prompt warns, and keeps the
                 ' first of each set of equal lines.
                 Form1.RichTextBox1.Lines = Form1.RichTextBox1.Lines.Distinct.ToArray
@@ -343,7 +326,7 @@ Public Class FormFind
                                "Confirm Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                                MessageBoxDefaultButton.Button1)
             If answer = Windows.Forms.DialogResult.Yes Then
-                Form1.RichTextBox1.Lines = Form1.RichTextBox1.Text.Split(New Char() {CChar(vbLf)}, StringSplitOptions.RemoveEmptyEntries)
+                Form1.RichTextBox1.Lines = Form1.RichTextBox1.Text.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
             ElseIf answer = Windows.Forms.DialogResult.No Then
                 Return
             End If

@@ -24,8 +24,6 @@ Module Functions
     ''' so callers must set filepath.Text first. Returns True when the text was written.
     ''' </summary>
     Public Function WriteTextFile() As Boolean
-        Dim TextFileLocation As String = Form1.SaveFileDialog1.FileName
-        Dim shortFileName As String = TextFileLocation.Substring(TextFileLocation.LastIndexOf("\"c) + 1)
         StringForTextFile = Form1.RichTextBox1.Text
         ' The existing file is deleted before writing; if the delete throws, the method returns
         ' False and nothing is written.
@@ -186,24 +184,18 @@ Module Functions
 
     ' Config Load
     Public Sub LoadDefaultConfig()
-        ' Lines are parsed as in this example: [Font Size] value="9.75" gives find "Font Size" and
-        ' defind2 "9.75".
+        ' Lines are parsed as in this example: [Font Size] value="9.75" gives settingName "Font Size"
+        ' and settingValue "9.75".
         If IO.File.Exists(IO.Directory.GetCurrentDirectory & "\Config.ini") = True Then
             Try
                 Dim sr As New IO.StreamReader(System.IO.Directory.GetCurrentDirectory & "\Config.ini")
                 Dim t As String = ""  'Entire Line Text
 
-                Dim find As String ' Text Found within decheck
-                Dim defind As String  ' Remaining Text in the Line
+                Dim settingName As String ' Text between the brackets
+                Dim remaining As String  ' Remaining Text in the Line
 
-                Dim searchColorForeRTB As String  'Foreground
-                Dim searchColorBackRTB As String  'Background
-                Dim SearchColorMenus As String
-                Dim searchColorStatus As String
                 Dim searchTab As String
                 Dim searchSize As String
-                Dim searchFont As String
-                Dim FontType As String
                 Dim searchDragDrop As String
                 Dim searchAutoWordSelect As String
                 Dim searchAlwaysOnTop As String
@@ -219,82 +211,75 @@ Module Functions
                         t = sr.ReadLine()
                         ' Only lines holding both "[" and a double quote are treated as settings;
                         ' all other lines are skipped.
-                        Dim ContainsTest As Integer = If(t.Contains("[") AndAlso t.Contains(""""), 1, 0)
-                        If ContainsTest = 1 Then
-                            find = t.Remove(0, t.IndexOf("[") + 1)
+                        If t.Contains("[") AndAlso t.Contains("""") Then
+                            settingName = t.Remove(0, t.IndexOf("[") + 1)
                             ' A "[" with no later "]" makes IndexOf return -1, so Substring throws
                             ' and ends the loop.
-                            find = find.Substring(0, find.IndexOf("]"))
-                            defind = t.Remove(0, t.IndexOf("value=") + 6)
+                            settingName = settingName.Substring(0, settingName.IndexOf("]"))
+                            remaining = t.Remove(0, t.IndexOf("value=") + 6)
                             ' Outer quotes and spaces are trimmed, then any quotes left inside are
                             ' removed.
-                            defind = defind.Trim(""""c).Trim()
-                            Dim defind2 As String = defind.Replace("""", "")
+                            remaining = remaining.Trim(""""c).Trim()
+                            Dim settingValue As String = remaining.Replace("""", "")
 
-                            Select Case find
+                            Select Case settingName
 
                                 Case "Editor Text Color"
-                                    searchColorForeRTB = defind2
-                                    Form1.RichTextBox1.ForeColor = ColorTranslator.FromHtml(searchColorForeRTB)
+                                    Form1.RichTextBox1.ForeColor = ColorTranslator.FromHtml(settingValue)
 
                                 Case "Editor Background Color"
-                                    searchColorBackRTB = defind2
-                                    Form1.RichTextBox1.BackColor = ColorTranslator.FromHtml(searchColorBackRTB)
+                                    Form1.RichTextBox1.BackColor = ColorTranslator.FromHtml(settingValue)
 
                                 Case "Top Menu Color"
-                                    SearchColorMenus = defind2
-                                    Form1.MenuStrip1.BackColor = ColorTranslator.FromHtml(SearchColorMenus)
+                                    Form1.MenuStrip1.BackColor = ColorTranslator.FromHtml(settingValue)
 
                                 Case "Bottom Status Menu Color"
-                                    searchColorStatus = defind2
-                                    Form1.StatusStrip1.BackColor = ColorTranslator.FromHtml(searchColorStatus)
+                                    Form1.StatusStrip1.BackColor = ColorTranslator.FromHtml(settingValue)
 
                                 Case "Font Size"
-                                    searchSize = CType(defind2, Single)
+                                    searchSize = CType(settingValue, Single)
                                     Form1.fontsize.Text = searchSize
 
                                 Case "Font Type"
-                                    FontType = Form1.fonttype.Text
-                                    searchFont = defind2
-                                    Form1.fonttype.Text = searchFont
+                                    Form1.fonttype.Text = settingValue
 
                                 Case "Tab Spacing Size"
-                                    searchTab = CType(defind2, Integer)
+                                    searchTab = CType(settingValue, Integer)
                                     ' NumericUpDown throws if the value lies outside its Minimum
                                     ' and Maximum, which ends the loop.
                                     FormTabs.TabSpaceSelectNum.Value = searchTab
 
                                 Case "Drag Drop Files"
-                                    searchDragDrop = CType(defind2, Boolean)
+                                    searchDragDrop = CType(settingValue, Boolean)
                                     Form1.AllowDragDropToolStripMenuItem.Checked = searchDragDrop
 
                                 Case "Auto Word Select"
-                                    searchAutoWordSelect = CType(defind2, Boolean)
+                                    searchAutoWordSelect = CType(settingValue, Boolean)
                                     Form1.RichTextBox1.AutoWordSelection = searchAutoWordSelect
                                     Form1.AutoSelectionToolStripMenuItem.Checked = searchAutoWordSelect 'Load into the menu check
 
                                 Case "Always On Top"
-                                    searchAlwaysOnTop = CType(defind2, Boolean)
+                                    searchAlwaysOnTop = CType(settingValue, Boolean)
                                     Form1.TopMost = searchAlwaysOnTop
                                     Form1.AlwaysOnTopToolStripMenuItem.Checked = searchAlwaysOnTop
 
                                 Case "Word Wrap"
-                                    searchWordWrap = CType(defind2, Boolean)
+                                    searchWordWrap = CType(settingValue, Boolean)
                                     Form1.RichTextBox1.WordWrap = searchWordWrap
                                     Form1.WordWrapToolStripMenuItem.Checked = searchWordWrap
 
                                 Case "Context Menu Sidebar"
-                                    searchContextMargin = CType(defind2, Boolean)
+                                    searchContextMargin = CType(settingValue, Boolean)
                                     Form1.ShowItemMarginToolStripMenuItem.Checked = searchContextMargin
 
                                 Case "Detect URL"
-                                    searchDetectURL = CType(defind2, Boolean)
+                                    searchDetectURL = CType(settingValue, Boolean)
                                     Form1.DetectURLToolStripMenuItem.Checked = searchDetectURL
 
                                 Case Else
                                     ' Unknown keys are only written to the debug output and
                                     ' otherwise ignored.
-                                    Debug.WriteLine("Setting not found: " & find & " with the value '" & defind2 & "'")
+                                    Debug.WriteLine("Setting not found: " & settingName & " with the value '" & settingValue & "'")
 
                             End Select
 
@@ -322,8 +307,7 @@ Module Functions
                 ' opens the folder that holds Config.ini in Explorer and exits whatever button is
                 ' pressed.
                 MessageBox.Show("There was an issue in loading your configuration file. You may have corrupt settings. This problem may be fixed by deleting config.ini and restarting the application", "Config Error", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
-                Dim sFilePath As String = IO.Directory.GetCurrentDirectory
-                System.Diagnostics.Process.Start("Explorer.exe", sFilePath)
+                System.Diagnostics.Process.Start("Explorer.exe", IO.Directory.GetCurrentDirectory)
                 Application.Exit()
             End Try
 
