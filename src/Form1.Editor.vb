@@ -120,7 +120,7 @@ Partial Public Class Form1
             End If
         End If
     End Sub
-    Private Sub RichTextbox1_KeyPress_Modifiers(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyDown
+    Private Sub RichTextBox1_KeyDown_Modifiers(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyDown
         ' Escape ends the whole application at once, with no save prompt from this handler.
         If e.KeyCode = Keys.Escape Then
             Application.Exit()
